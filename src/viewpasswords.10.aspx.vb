@@ -395,12 +395,12 @@ Partial Public Class passwords_Shared_viewpasswords
 
         Dim grid1Column1 As GridBoundColumn = CType(RadGrid1.Columns.FindByUniqueName("LastUpdated"), GridBoundColumn)
         If Not Session("UserCultureInfo").ToString() = "" Then
-            Dim userCulture As New Globalization.CultureInfo(Session("UserCultureInfo").ToString(), False)
-            Dim dateAndTimeInfo As Globalization.DateTimeFormatInfo = userCulture.DateTimeFormat
+            Dim userCulture As New System.Globalization.CultureInfo(Session("UserCultureInfo").ToString(), False)
+            Dim dateAndTimeInfo As System.Globalization.DateTimeFormatInfo = userCulture.DateTimeFormat
             grid1Column1.DataFormatString = "{0:" + dateAndTimeInfo.ShortDatePattern + " " + dateAndTimeInfo.LongTimePattern + "}"
         Else
-            Dim defaultCulture As New Globalization.CultureInfo(Session("CultureInfo").ToString(), False)
-            Dim dateAndTimeInfo2 As Globalization.DateTimeFormatInfo = defaultCulture.DateTimeFormat
+            Dim defaultCulture As New System.Globalization.CultureInfo(Session("CultureInfo").ToString(), False)
+            Dim dateAndTimeInfo2 As System.Globalization.DateTimeFormatInfo = defaultCulture.DateTimeFormat
             grid1Column1.DataFormatString = "{0:" + dateAndTimeInfo2.ShortDatePattern + " " + dateAndTimeInfo2.LongTimePattern + "}"
         End If
 

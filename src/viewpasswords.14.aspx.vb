@@ -19,7 +19,7 @@ Partial Public Class passwords_Shared_viewpasswords
             RadGrid1.MasterTableView.GetColumn("GenericField1Password").Visible = False
             RadGrid1.MasterTableView.GetColumn("GenericField2Password").Visible = False
             RadGrid1.MasterTableView.GetColumn("GenericField3Password").Visible = False
-            RadGrid1.MasterTableView.GetColumn("GenericField3Password").Visible = False
+            RadGrid1.MasterTableView.GetColumn("GenericField9Password").Visible = False
             RadGrid1.MasterTableView.GetColumn("GenericField4Password").Visible = False
             RadGrid1.MasterTableView.GetColumn("GenericField5Password").Visible = False
             RadGrid1.MasterTableView.GetColumn("GenericField6Password").Visible = False

@@ -112,10 +112,6 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         target.SetDataBoundString(1, Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(container.DataItem, "GenericField2").ToString()) = "", "none", "block"), CultureInfo.CurrentCulture))
     End Sub
 
-    Private Shared Function EncodeForScriptHref(ByVal value As Object) As String
-        Dim text As String = HttpUtility.JavaScriptStringEncode(Convert.ToString(value, CultureInfo.CurrentCulture)).Replace("%", "\u0025")
-        Return HttpUtility.HtmlAttributeEncode(text)
-    End Function
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control304() As WebControls.Image

@@ -728,13 +728,6 @@ Partial Public Class passwords_shared_viewpasswords_aspx
 
     End Function
 
-    Private Function EncodeForScriptHref(ByVal value As Object) As String
-
-        Dim text As String = System.Convert.ToString(value, System.Globalization.CultureInfo.CurrentCulture)
-
-        Return System.Web.HttpUtility.HtmlAttributeEncode(System.Web.HttpUtility.JavaScriptStringEncode(text).Replace("%", "%25"))
-
-    End Function
 
 
 End Class

@@ -81,7 +81,7 @@ Namespace ASP
             Dim container As GridItem
             Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             container = CType(literal.BindingContainer, GridItem)
-            literal.SetDataBoundString(0, EncodeScriptUrlArgument(Me.Eval("GenericField3")))
+            literal.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField3")))
             literal.SetDataBoundString(1, Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(container.DataItem, "GenericField3").ToString()) = "", "none", "block"), CultureInfo.CurrentCulture))
         End Sub
 
@@ -194,7 +194,7 @@ Namespace ASP
             Dim container As GridItem
             Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             container = CType(literal.BindingContainer, GridItem)
-            literal.SetDataBoundString(0, EncodeScriptUrlArgument(Me.Eval("GenericField3")))
+            literal.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField3")))
             literal.SetDataBoundString(1, Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(container.DataItem, "GenericField3").ToString()) Is DBNull.Value Or DataBinder.Eval(container.DataItem, "GenericField3").ToString() = "", "&nbsp;", HttpUtility.HtmlEncode(Me.Eval("GenericField3"))), CultureInfo.CurrentCulture))
         End Sub
 

@@ -71,13 +71,10 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Dim Container As Global.Telerik.Web.UI.GridItem
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
         Container = CType(target.BindingContainer, Global.Telerik.Web.UI.GridItem)
-        target.SetDataBoundString(0, ScriptUrlArgument(Me.Eval("GenericField4")))
+        target.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField4")))
         target.SetDataBoundString(1, System.Convert.ToString(IIf(System.Web.HttpUtility.HtmlEncode(System.Web.UI.DataBinder.Eval(Container.DataItem, "GenericField4").ToString()) = "", "none", "block"), System.Globalization.CultureInfo.CurrentCulture))
     End Sub
 
-    Private Shared Function ScriptUrlArgument(ByVal value As Object) As String
-        Return System.Uri.EscapeDataString(System.Web.HttpUtility.JavaScriptStringEncode(System.Convert.ToString(value, System.Globalization.CultureInfo.CurrentCulture)))
-    End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControl__control344() As System.Web.UI.WebControls.Image
@@ -188,7 +185,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Dim Container As Global.Telerik.Web.UI.GridItem
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
         Container = CType(target.BindingContainer, Global.Telerik.Web.UI.GridItem)
-        target.SetDataBoundString(0, ScriptUrlArgument(Me.Eval("GenericField4")))
+        target.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField4")))
         target.SetDataBoundString(1, System.Convert.ToString(IIf(System.Web.HttpUtility.HtmlEncode(System.Web.UI.DataBinder.Eval(Container.DataItem, "GenericField4").ToString()) Is System.DBNull.Value Or System.Web.UI.DataBinder.Eval(Container.DataItem, "GenericField4").ToString() = "", "&nbsp;", System.Web.HttpUtility.HtmlEncode(Me.Eval("GenericField4"))), System.Globalization.CultureInfo.CurrentCulture))
     End Sub
 

@@ -11,7 +11,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     Public Sub __DataBind__control403(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender,System.Web.UI.DataBoundLiteralControl)
         Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer,Telerik.Web.UI.GridItem)
-        target.SetDataBoundString(0, ScriptHrefArgument(Me.Eval("GenericField7")))
+        target.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField7")))
         target.SetDataBoundString(1, System.Convert.ToString(IIf(System.Web.HttpUtility.HtmlEncode(System.Web.UI.DataBinder.Eval(Container.DataItem,"GenericField7").ToString) = "", "none", "block"), System.Globalization.CultureInfo.CurrentCulture))
     End Sub
 
@@ -190,7 +190,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     Public Sub __DataBind__control410(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender,System.Web.UI.DataBoundLiteralControl)
         Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer,Telerik.Web.UI.GridItem)
-        target.SetDataBoundString(0, ScriptHrefArgument(Me.Eval("GenericField7")))
+        target.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField7")))
         target.SetDataBoundString(1, System.Convert.ToString(IIf(System.Web.HttpUtility.HtmlEncode(System.Web.UI.DataBinder.Eval(Container.DataItem,"GenericField7").ToString) Is DBNull.Value Or System.Web.UI.DataBinder.Eval(Container.DataItem,"GenericField7").ToString = "", "&nbsp;", System.Web.HttpUtility.HtmlEncode(Me.Eval("GenericField7"))), System.Globalization.CultureInfo.CurrentCulture))
     End Sub
 
@@ -503,7 +503,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     Public Sub __DataBind__control423(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender,System.Web.UI.DataBoundLiteralControl)
         Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer,Telerik.Web.UI.GridItem)
-        target.SetDataBoundString(0, ScriptHrefArgument(Me.Eval("GenericField8")))
+        target.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField8")))
         target.SetDataBoundString(1, System.Convert.ToString(IIf(System.Web.HttpUtility.HtmlEncode(System.Web.UI.DataBinder.Eval(Container.DataItem,"GenericField8").ToString) = "", "none", "block"), System.Globalization.CultureInfo.CurrentCulture))
     End Sub
 

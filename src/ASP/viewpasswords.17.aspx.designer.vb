@@ -70,7 +70,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Dim Container As Telerik.Web.UI.GridItem
         Container = CType(__ctrl.BindingContainer, Telerik.Web.UI.GridItem)
 
-        __ctrl.SetDataBoundString(0, Me.ToScriptArgument(Me.Eval("GenericField10")))
+        __ctrl.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField10")))
         __ctrl.SetDataBoundString(1, System.Convert.ToString(IIf(System.Web.HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "GenericField10").ToString) Is DBNull.Value Or DataBinder.Eval(Container.DataItem, "GenericField10").ToString = "", "&nbsp;", System.Web.HttpUtility.HtmlEncode(Me.Eval("GenericField10"))), System.Globalization.CultureInfo.CurrentCulture))
     End Sub
 
@@ -339,9 +339,9 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Dim Container As Telerik.Web.UI.GridItem
         Container = CType(__ctrl.BindingContainer, Telerik.Web.UI.GridItem)
 
-        __ctrl.SetDataBoundString(0, Me.ToScriptArgument(Me.Eval("URL")))
+        __ctrl.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("URL")))
 
-        __ctrl.SetDataBoundString(1, Me.ToScriptArgument(Me.Eval("PasswordID")))
+        __ctrl.SetDataBoundString(1, EncodeForScriptHref(Me.Eval("PasswordID")))
 
         __ctrl.SetDataBoundString(2, System.Convert.ToString(IIf(System.Web.HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "URL").ToString) = "", "none", "block"), System.Globalization.CultureInfo.CurrentCulture))
     End Sub
@@ -560,9 +560,9 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Dim Container As Telerik.Web.UI.GridItem
         Container = CType(__ctrl.BindingContainer, Telerik.Web.UI.GridItem)
 
-        __ctrl.SetDataBoundString(0, Me.ToScriptArgument(Me.Eval("URL")))
+        __ctrl.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("URL")))
 
-        __ctrl.SetDataBoundString(1, Me.ToScriptArgument(Me.Eval("PasswordID")))
+        __ctrl.SetDataBoundString(1, EncodeForScriptHref(Me.Eval("PasswordID")))
 
         __ctrl.SetDataBoundString(2, System.Convert.ToString(IIf(System.Web.HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "URL").ToString) Is DBNull.Value Or System.Web.HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "URL").ToString) = "", "&nbsp;", System.Web.HttpUtility.HtmlEncode(Me.Eval("URL"))), System.Globalization.CultureInfo.CurrentCulture))
     End Sub

@@ -103,7 +103,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
       Dim container As GridItem
       Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
       container = CType(target.BindingContainer, GridItem)
-      target.SetDataBoundString(0, EncodeScriptUrlArgument(Convert.ToString(Eval("GenericField8"), CultureInfo.CurrentCulture)))
+      target.SetDataBoundString(0, EncodeForScriptHref(Eval("GenericField8")))
       target.SetDataBoundString(1, Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(container.DataItem, "GenericField8").ToString()) Is DBNull.Value Or DataBinder.Eval(container.DataItem, "GenericField8").ToString() = "", "&nbsp;", HttpUtility.HtmlEncode(Eval("GenericField8"))), CultureInfo.CurrentCulture))
    End Sub
 
@@ -298,7 +298,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
       Dim container As GridItem
       Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
       container = CType(target.BindingContainer, GridItem)
-      target.SetDataBoundString(0, EncodeScriptUrlArgument(Convert.ToString(Eval("GenericField9"), CultureInfo.CurrentCulture)))
+      target.SetDataBoundString(0, EncodeForScriptHref(Eval("GenericField9")))
       target.SetDataBoundString(1, Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(container.DataItem, "GenericField9").ToString()) = "", "none", "block"), CultureInfo.CurrentCulture))
    End Sub
 

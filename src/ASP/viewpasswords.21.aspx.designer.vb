@@ -6,25 +6,9 @@ Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
     Inherits Global.passwords_Shared_viewpasswords
 
-    '''<summary>
-    '''AddButton control.
-    '''</summary>
-    Protected WithEvents AddButton As Global.System.Web.UI.WebControls.LinkButton
 
-    '''<summary>
-    '''ModifyActions control.
-    '''</summary>
-    Protected WithEvents ModifyActions As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-    '''<summary>
-    '''DocumentsButton control.
-    '''</summary>
-    Protected WithEvents DocumentsButton As Global.System.Web.UI.WebControls.LinkButton
 
-    '''<summary>
-    '''PermalinkButton control.
-    '''</summary>
-    Protected WithEvents PermalinkButton As Global.System.Web.UI.WebControls.LinkButton
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControl__control551() As Telerik.Web.UI.GridTemplateColumn

@@ -6,41 +6,9 @@ Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
     Inherits Global.passwords_Shared_viewpasswords
 
-    '''<summary>
-    '''GridActions3 control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GridActions3 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-    '''<summary>
-    '''UserName_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents UserName_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''Description_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents Description_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''GenericField1_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField1_Visible As Global.System.Web.UI.WebControls.CheckBox
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control683() As Telerik.Web.UI.RadComboBoxItem

@@ -6,221 +6,29 @@ Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
     Inherits Global.passwords_Shared_viewpasswords
 
-    '''<summary>
-    '''GenericField2_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField2_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''GenericField3_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField3_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''GenericField4_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField4_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''GenericField5_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField5_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''GenericField6_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField6_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''GenericField7_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField7_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''GenericField8_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField8_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''GenericField9_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField9_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''GenericField10_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField10_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''AccountType_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents AccountType_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''URL_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents URL_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''Password_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents Password_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''PasswordStrength_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents PasswordStrength_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''ExpiryDate_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents ExpiryDate_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''Notes_Visible control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents Notes_Visible As Global.System.Web.UI.WebControls.CheckBox
 
-    '''<summary>
-    '''GenericField1_Label control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField1_Label As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''GenericField2_Label control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField2_Label As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''GenericField3_Label control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField3_Label As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''GenericField4_Label control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField4_Label As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''GenericField5_Label control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField5_Label As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''GenericField6_Label control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField6_Label As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''GenericField7_Label control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField7_Label As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''GenericField8_Label control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField8_Label As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''GenericField9_Label control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents GenericField9_Label As Global.System.Web.UI.WebControls.TextBox
 
     <Global.System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControl__control699() As Global.System.Web.UI.LiteralControl

@@ -74,7 +74,7 @@ Namespace ASP
             Dim container As GridItem
             Dim target As DataBoundLiteralControl = DirectCast(sender, DataBoundLiteralControl)
             container = DirectCast(target.BindingContainer, GridItem)
-            target.SetDataBoundString(0, ScriptUrlArgument(Eval("GenericField9")))
+            target.SetDataBoundString(0, EncodeForScriptHref(Eval("GenericField9")))
             target.SetDataBoundString(1, Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(container.DataItem, "GenericField9").ToString()) Is DBNull.Value Or DataBinder.Eval(container.DataItem, "GenericField9").ToString() = "", "&nbsp;", HttpUtility.HtmlEncode(Eval("GenericField9"))), CultureInfo.CurrentCulture))
         End Sub
 
@@ -269,7 +269,7 @@ Namespace ASP
             Dim container As GridItem
             Dim target As DataBoundLiteralControl = DirectCast(sender, DataBoundLiteralControl)
             container = DirectCast(target.BindingContainer, GridItem)
-            target.SetDataBoundString(0, ScriptUrlArgument(Eval("GenericField10")))
+            target.SetDataBoundString(0, EncodeForScriptHref(Eval("GenericField10")))
             target.SetDataBoundString(1, Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(container.DataItem, "GenericField10").ToString()) = "", "none", "block"), CultureInfo.CurrentCulture))
         End Sub
 

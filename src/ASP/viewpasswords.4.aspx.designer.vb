@@ -8,41 +8,9 @@ Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
     Inherits Global.passwords_Shared_viewpasswords
 
-    '''<summary>
-    '''Img1 control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents Img1 As Global.System.Web.UI.WebControls.ImageButton
 
-    '''<summary>
-    '''LoadingAnimation control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents LoadingAnimation As Global.System.Web.UI.WebControls.Image
 
-    '''<summary>
-    '''SearchButton control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents SearchButton As Global.System.Web.UI.WebControls.ImageButton
 
-    '''<summary>
-    '''EraseButton control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents EraseButton As Global.System.Web.UI.WebControls.ImageButton
 
     <DebuggerNonUserCode>
     Private Function __BuildControl__control81() As AjaxSetting

@@ -8,30 +8,10 @@ Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
     Inherits Global.passwords_Shared_viewpasswords
 
-    '''<summary>
-    '''ListAdminActions control.
-    '''</summary>
-    Protected WithEvents ListAdminActions As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-    '''<summary>
-    '''ActionsToolbar control.
-    '''</summary>
-    Protected WithEvents ActionsToolbar As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-    '''<summary>
-    '''RecentyActivityImage control.
-    '''</summary>
-    Protected WithEvents RecentyActivityImage As Global.System.Web.UI.WebControls.Image
 
-    '''<summary>
-    '''ImageButton1 control.
-    '''</summary>
-    Protected WithEvents ImageButton1 As Global.System.Web.UI.WebControls.ImageButton
 
-    '''<summary>
-    '''ClearFilterButton control.
-    '''</summary>
-    Protected WithEvents ClearFilterButton As Global.System.Web.UI.WebControls.LinkButton
 
     ''' <summary>
     ''' Marked as non-user code so the debugger steps over this builder when only user code is being

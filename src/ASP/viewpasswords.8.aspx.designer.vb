@@ -9,14 +9,6 @@ Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
     Inherits Global.passwords_Shared_viewpasswords
 
-    '''<summary>
-    '''ActionsToolbar2 control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents ActionsToolbar2 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     <DebuggerNonUserCode()>
     Private Function __BuildControlActionsToolbar2() As HtmlGenericControl

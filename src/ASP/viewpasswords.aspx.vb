@@ -38,7 +38,7 @@ Namespace ASP
             Dim Container As Telerik.Web.UI.GridItem
             Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
             Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            target.SetDataBoundString(0, EncodeForScriptLink(Me.Eval("GenericField6")))
+            target.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField6")))
             target.SetDataBoundString(1, System.Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "GenericField6").ToString()) = "", "none", "block"), CultureInfo.CurrentCulture))
         End Sub
 
@@ -156,7 +156,7 @@ Namespace ASP
             Dim Container As Telerik.Web.UI.GridItem
             Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
             Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            target.SetDataBoundString(0, EncodeForScriptLink(Me.Eval("GenericField6")))
+            target.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField6")))
             target.SetDataBoundString(1, System.Convert.ToString(IIf(CObj(HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "GenericField6").ToString())) Is DBNull.Value Or DataBinder.Eval(Container.DataItem, "GenericField6").ToString() = "", "&nbsp;", HttpUtility.HtmlEncode(Me.Eval("GenericField6"))), CultureInfo.CurrentCulture))
         End Sub
 
