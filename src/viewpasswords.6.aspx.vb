@@ -137,9 +137,9 @@ Partial Class passwords_Shared_viewpasswords
 
     Protected Sub AddButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AddButton.Click
 
-        ' Whether the Export item is visible is passed on to the add page as "True" or "False" in
+        ' Whether the Export item is enabled is passed on to the add page as "True" or "False" in
         ' the query string.
-        Dim ButtonState As Boolean = ListAdminActionsComboBox.FindItemByValue("Export").Visible
+        Dim ButtonState As Boolean = ListAdminActionsComboBox.FindItemByValue("Export").Enabled
 
         ' The filter state is saved before the window opens, so it is stored along with the items
         ' that get added.
@@ -160,7 +160,7 @@ Partial Class passwords_Shared_viewpasswords
     ''' </summary>
     Protected Sub AddButton2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AddButton2.Click
 
-        Dim ButtonState As Boolean = ListAdminActionsComboBox2.FindItemByValue("Export").Visible
+        Dim ButtonState As Boolean = ListAdminActionsComboBox2.FindItemByValue("Export").Enabled
 
         SaveGridFilterState() ' Must call this method here, so that items are added and save to the database table
         Dim an_Script As String

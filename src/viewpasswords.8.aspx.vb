@@ -25,7 +25,6 @@ Partial Class passwords_Shared_viewpasswords
 
         For Each dr As DataRow In dtLocalAccount.Rows
 
-            HostID = Session("HostID")
             HostName = dr("HostName").ToString
             HostType = dr("HostType").ToString
             OperatingSystem = dr("OperatingSystem").ToString
@@ -70,7 +69,7 @@ Partial Class passwords_Shared_viewpasswords
         Dim ItemValue As String = e.Item.Value.ToString
 
         Dim Values() As String = ItemValue.Split("¿")
-        Session("Description") = Values(1) 'Used in auditing event if Global Administrator has to change password permissions
+        Session("Description") = Values(8) 'Used in auditing event if Global Administrator has to change password permissions
 
         Select Case e.Item.Text
             Case "Check-In Password"
