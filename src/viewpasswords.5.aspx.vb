@@ -405,7 +405,8 @@ Partial Class passwords_Shared_viewpasswords
 
     ' Sets, from the list's column settings, the column checkboxes that LoadUsersPasswordListColumns and the
     ' exports read, and each generic field's label and field type. Each GenericFieldN_Settings value is a
-    ' ';'-separated list: element 0 is the field's label and element 1 its field type.
+    ' ';'-separated list of 8 elements: element 0 is the field's label and element 7 its field type. The generic
+    ' fields' URL columns start hidden: LoadUsersPasswordListColumns shows one of them for URL fields.
     Sub ApplyPasswordListColumnSettings()
 
         Dim dt As DataTable = Passwordstate.PasswordList.QueryPasswordListColumns(Session("PasswordListID"))
@@ -417,9 +418,11 @@ Partial Class passwords_Shared_viewpasswords
                 box.Checked = True
             Next
             For i As Integer = 0 To 9
-                Dim settings As String() = (DR("GenericField" & (i + 1) & "_Settings").ToString() & ";").Split(";"c)
+                Dim settings As String() = (DR("GenericField" & (i + 1) & "_Settings").ToString() & ";;;;;;;").Split(";"c)
                 If settings(0) <> "" Then labels(i).Text = settings(0)
-                fieldTypes(i).Text = settings(1)
+                fieldTypes(i).Text = settings(7)
+                RadGrid1.MasterTableView.GetColumn("GenericField" & (i + 1) & "URL1").Visible = False
+                RadGrid1.MasterTableView.GetColumn("GenericField" & (i + 1) & "URL2").Visible = False
             Next
         Next
 

@@ -837,9 +837,6 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Me.SetStringResourcePointer(__stringResource, 0)
         __BuildControlTree(Me)
         AddWrappedFileDependencies(__fileDependencies)
-        ' This is set after the tree is built. Controls that inherit their mode from the page then
-        ' run without request validation, so markup-like posted values reach the handlers as sent.
-        Me.ValidateRequestMode = Global.System.Web.UI.ValidateRequestMode.Disabled
     End Sub
 
     <DebuggerNonUserCode>
