@@ -292,10 +292,11 @@ Partial Class passwords_Shared_viewpasswords
     End Sub
 
     ''' <summary>
-    ''' The search term is kept in the session so that LoadGridFilterState can put it back later.
+    ''' The grid filter and the search term are kept in the session so that LoadGridFilterState can put them back later.
     ''' </summary>
     Private Sub SaveGridFilterState()
 
+        Session("GridFilter_Passwords") = RadGrid1.MasterTableView.FilterExpression
         Session("RadFilter_SearchTerm") = RadComboBox1.Text
 
     End Sub
@@ -303,6 +304,7 @@ Partial Class passwords_Shared_viewpasswords
     Private Sub LoadGridFilterState()
 
         If Session("GridFilter_Passwords") <> "" And Session("Passwords_ShowFilters") = "True" Then
+            RadGrid1.MasterTableView.FilterExpression = Session("GridFilter_Passwords")
             ' The search box is restored under the same conditions as the filter boxes.
             RadComboBox1.Text = Session("RadFilter_SearchTerm")
         End If

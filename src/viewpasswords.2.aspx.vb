@@ -54,6 +54,7 @@ Partial Public Class passwords_Shared_viewpasswords
                     RadComboBox1.Text = Session("RadFilter_SearchTerm")
                 End If
             End If
+            LoadGridFilterState()
 
             If Session("ShowWebAPIIDs") = False Then
 

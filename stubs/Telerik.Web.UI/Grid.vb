@@ -61,7 +61,7 @@ Namespace Telerik.Web.UI
         Public Property UniqueName As String = ""
         Public Property HeaderText As String = ""
         Public Property SortExpression As String = ""
-        Public Property DataField As String = ""
+        Public Property DataField As String ' Nothing until set, so an empty name matches no column
         Public Property DataType As Type
         Public Property AutoPostBackOnFilter As Boolean
         Public Property CurrentFilterFunction As GridKnownFunction
