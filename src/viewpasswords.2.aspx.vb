@@ -10,6 +10,11 @@ Partial Public Class passwords_Shared_viewpasswords
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
+        ' Every request that binds the grid needs the list: the generic password fields' strength is checked against it.
+        If Session("BadPasswordStrengthIndicator") <> "5" Then
+            ReturnBadPasswordsArray()
+        End If
+
         If Not Page.IsPostBack Then
 
             Common.QuerySessionStatus(Page.Request.Url.AbsolutePath)
@@ -38,10 +43,6 @@ Partial Public Class passwords_Shared_viewpasswords
             ' Both buttons get the count because either toolbar may be the visible one.
             DocumentsButton.Text = "Documents (" & documentCount & ")"
             DocumentsButton2.Text = "Documents (" & documentCount & ")"
-
-            If Session("BadPasswordStrengthIndicator") <> "5" Then
-                ReturnBadPasswordsArray()
-            End If
 
             ' With stickiness off, the stored term is cleared as well as the box, so an old term
             ' is not restored if stickiness is later turned on. With it on, an empty stored term
