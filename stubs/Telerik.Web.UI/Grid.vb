@@ -119,6 +119,13 @@ Namespace Telerik.Web.UI
 
         Friend Overrides Sub BindCell(cell As TableCell, dataItem As Object)
             Dim v = DataBinder.GetPropertyValue(dataItem, DataField)
+            ' Text stored for a typed column (a date generic field) is read as that type, so its format applies.
+            If TypeOf v Is String AndAlso DataType IsNot Nothing AndAlso DataType IsNot GetType(String) Then
+                Try
+                    v = Convert.ChangeType(v, DataType, Globalization.CultureInfo.InvariantCulture)
+                Catch ex As FormatException
+                End Try
+            End If
             Dim s = If(v Is Nothing OrElse IsDBNull(v), "", If(DataFormatString = "", v.ToString(), String.Format(DataFormatString, v)))
             cell.Text = If(s = "", "&nbsp;", s)
         End Sub
