@@ -1,5 +1,6 @@
 ' Stand-in for the commercial UI control library, written from the page's calls: the data grid.
-' Data comes from NeedDataSource (first load, at PreRender, and on Rebind); sorting, the
+' Data comes from NeedDataSource (first load, at PreRender, and on Rebind, unless the page set
+' DataSource itself since the last binding, as FilterAuditingByUser does); sorting, the
 ' FilterExpression (DataView row-filter syntax) and paging are applied to the DataTable here.
 ' Rows are naming containers added to the grid before binding; on a postback they are rebuilt
 ' from view state (same IDs), so controls in rows raise their events. Rendered as a table.
@@ -493,8 +494,9 @@ Namespace Telerik.Web.UI
         End Sub
 
         Public Sub Rebind()
-            RaiseEvent NeedDataSource(Me, New GridNeedDataSourceEventArgs)
+            If DataSource Is Nothing Then RaiseEvent NeedDataSource(Me, New GridNeedDataSourceEventArgs)
             Dim table = If(TryCast(DataSource, DataTable), TryCast(DataSource, DataView)?.ToTable())
+            DataSource = Nothing
             Dim view = New DataView(If(table, New DataTable))
             view.RowFilter = MasterTableView.FilterExpression
             view.Sort = MasterTableView.SortExpressions.Sort
