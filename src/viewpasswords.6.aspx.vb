@@ -177,6 +177,7 @@ Partial Class passwords_Shared_viewpasswords
     Protected Sub GridActionsComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As Telerik.Web.UI.RadComboBoxSelectedIndexChangedEventArgs) Handles GridActionsComboBox.SelectedIndexChanged
 
         Dim strNewPageSizeValue As String = GridActionsComboBox.SelectedValue
+        Dim selectedAction As String = strNewPageSizeValue
 
         ' "0" turns paging off but keeps the current PageSize. "Save" stores the current size. Any
         ' other value must be numeric and becomes the page size.
@@ -200,7 +201,7 @@ Partial Class passwords_Shared_viewpasswords
         ' still a change of selection.
         GridActionsComboBox.SelectedValue = "Grid Layout Actions..."
 
-        If strNewPageSizeValue <> "Save" Then
+        If selectedAction <> "Save" Then
             Session("Passwords_Records") = strNewPageSizeValue
             ' All nine screen options are written together, so each session value must already be
             ' set, not just the one that changed.
@@ -223,6 +224,7 @@ Partial Class passwords_Shared_viewpasswords
     Protected Sub GridActionsComboBox2_SelectedIndexChanged(ByVal sender As Object, ByVal e As Telerik.Web.UI.RadComboBoxSelectedIndexChangedEventArgs) Handles GridActionsComboBox2.SelectedIndexChanged
 
         Dim strNewPageSizeValue As String = GridActionsComboBox2.SelectedValue
+        Dim selectedAction As String = strNewPageSizeValue
 
         Select Case strNewPageSizeValue
             Case "0"
@@ -239,7 +241,7 @@ Partial Class passwords_Shared_viewpasswords
         RadGrid1.Rebind()
         GridActionsComboBox2.SelectedValue = "Grid Layout Actions..."
 
-        If strNewPageSizeValue <> "Save" Then
+        If selectedAction <> "Save" Then
             Session("Passwords_Records") = strNewPageSizeValue
             Passwordstate.User.UpdateScreenOptions(Session("Passwords_Records"), Session("Passwords_ShowHeader"), Session("Passwords_ShowFilters"), Session("RecentActivity_Records"), Session("RecentActivity_ShowHeader"), Session("RecentActivity_Visible"), Session("Charts_Visible"), Session("PagerStyle"), Session("PieChartTheme"))
         End If
@@ -260,6 +262,7 @@ Partial Class passwords_Shared_viewpasswords
     Protected Sub GridActionsComboBox3_SelectedIndexChanged(ByVal sender As Object, ByVal e As Telerik.Web.UI.RadComboBoxSelectedIndexChangedEventArgs) Handles GridActionsComboBox3.SelectedIndexChanged
 
         Dim strNewPageSizeValue As String = GridActionsComboBox3.SelectedValue
+        Dim selectedAction As String = strNewPageSizeValue
 
         Select Case strNewPageSizeValue
             Case "0"
@@ -278,7 +281,7 @@ Partial Class passwords_Shared_viewpasswords
         RadGrid2.Rebind()
         GridActionsComboBox3.SelectedValue = "Grid Layout Actions..."
 
-        If strNewPageSizeValue <> "Save" Then
+        If selectedAction <> "Save" Then
             Session("RecentActivity_Records") = strNewPageSizeValue
             Passwordstate.User.UpdateScreenOptions(Session("Passwords_Records"), Session("Passwords_ShowHeader"), Session("Passwords_ShowFilters"), Session("RecentActivity_Records"), Session("RecentActivity_ShowHeader"), Session("RecentActivity_Visible"), Session("Charts_Visible"), Session("PagerStyle"), Session("PieChartTheme"))
         End If
