@@ -18,7 +18,7 @@ Public Class Site
         Dim req = CType(WebRequest.Create(Root & path), HttpWebRequest)
         req.CookieContainer = Cookies : req.AllowAutoRedirect = False : Url = path
         If fields.Length > 0 Then
-            Dim pairs = Enumerable.Range(0, fields.Length \ 2).Select(Function(i) Uri.EscapeDataString(fields(2 * i)) & "=" & Uri.EscapeDataString(fields(2 * i + 1)))
+            Dim pairs = Enumerable.Range(0, fields.Length \ 2).Select(Function(i) WebUtility.UrlEncode(fields(2 * i)) & "=" & WebUtility.UrlEncode(fields(2 * i + 1)))
             Dim data = Text.Encoding.UTF8.GetBytes(String.Join("&", pairs))
             req.Method = "POST" : req.ContentType = "application/x-www-form-urlencoded"
             Using s = req.GetRequestStream() : s.Write(data, 0, data.Length) : End Using
