@@ -202,8 +202,7 @@ Partial Public Class passwords_Shared_viewpasswords
     End Sub
 
     ''' <summary>
-    ''' Both action menus offer the same values and must be kept in step. Only the "WebAPI" case
-    ''' differs between the two handlers.
+    ''' Both action menus offer the same values and must be kept in step.
     ''' </summary>
     Protected Sub ListAdminActionsComboBox_SelectedIndexChanged(ByVal o As Object, ByVal e As RadComboBoxSelectedIndexChangedEventArgs) Handles ListAdminActionsComboBox.SelectedIndexChanged
         Dim ProcessAction As String = ListAdminActionsComboBox.SelectedItem.Value
@@ -406,15 +405,18 @@ Partial Public Class passwords_Shared_viewpasswords
                     ScriptManager.RegisterStartupScript(Me, Me.GetType(), "javascriptFunction", strToolTip.ToString(), True)
                 End If
             Case "WebAPI"
-                ' In this menu the toggle only shows or hides the list ID label.
                 If Session("ShowWebAPIIDs") = True Then
                     Session("ShowWebAPIIDs") = False
-                    PasswordListIDLabel.Visible = False
+                    APIInformation.Visible = False
+                    GridHeaderInformation.Visible = True
+                    DescriptionSpan.Visible = True
                     RadGrid1.Rebind()
                 Else
                     Session("ShowWebAPIIDs") = True
                     PasswordListIDLabel.Text = "(PasswordListID = " & Session("PasswordListID") & ")"
-                    PasswordListIDLabel.Visible = True
+                    APIInformation.Visible = True
+                    GridHeaderInformation.Visible = False
+                    DescriptionSpan.Visible = False
                     RadGrid1.Rebind()
                 End If
             Case "ExportPermissions", "EnumeratedPermissions", "ExportPasswordStrength", "Export", "ExportHistory"

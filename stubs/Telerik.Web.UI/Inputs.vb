@@ -173,7 +173,8 @@ Namespace Telerik.Web.UI
 
         Public Function LoadPostData(postDataKey As String, postCollection As Specialized.NameValueCollection) As Boolean Implements IPostBackDataHandler.LoadPostData
             Dim n As Integer
-            If Not Integer.TryParse(postCollection(postDataKey), n) OrElse n = SelectedIndex OrElse n < 0 OrElse n >= Items.Count Then Return False
+            ' As in a browser, an item rendered disabled (a separator too) can't be chosen.
+            If Not Integer.TryParse(postCollection(postDataKey), n) OrElse n = SelectedIndex OrElse n < 0 OrElse n >= Items.Count OrElse Items(n).IsSeparator OrElse Not Items(n).Enabled Then Return False
             SelectedIndex = n
             Return True
         End Function
