@@ -19,9 +19,9 @@ INSERT INTO FeaturePermissions (FeatureName, UserID) VALUES ('API Permissions', 
 INSERT INTO FeaturePermissions (FeatureName, UserID) VALUES ('Password List Templates', 'aadmin');
 
 INSERT INTO PasswordLists (PasswordListID, PasswordList, Description, TreePath, PrivatePasswordList, APIKey)
-  VALUES (1, 'Web Servers', 'Accounts of the public web server farm', '\Infrastructure\Web Servers', 0, '');
+  VALUES (1, 'Web Servers', 'Accounts of the public web server farm', '\Infrastructure', 0, '');
 INSERT INTO PasswordLists (PasswordListID, PasswordList, Description, TreePath, PrivatePasswordList, APIKey)
-  VALUES (2, 'John Smith (Private)', 'Private list of John Smith', '\Private\John Smith', 1, '');
+  VALUES (2, 'John Smith (Private)', 'Private list of John Smith', '\Private', 1, '');
 
 INSERT INTO PasswordListColumnSettings (PasswordListID, GenericField1_Visible, GenericField1_Settings) VALUES (1, 1, 'Recovery Key;;;;;;;3');
 INSERT INTO PasswordListColumnSettings (PasswordListID) VALUES (2);
