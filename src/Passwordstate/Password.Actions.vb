@@ -104,7 +104,7 @@ Namespace Passwordstate
         End Sub
 
         ' Asks the record's host (HostID; its AD domain when there is none) whether its user name and password are right, and
-        ' records the answer. The host is reached at 127.0.0.1, port appSettings "AccountHostPort": one line
+        ' records the answer. The host is reached at appSettings "AccountHostAddress", port "AccountHostPort": one line
         ' "HostName<TAB>UserName<TAB>Password" out, "success" or the reason back.
         Public Shared Function ProcessAccountHeartbeat(PasswordID As Object, HostID As String) As Boolean
             Dim dt = Database.Table("SELECT p.PasswordID, p.PasswordListID, p.UserName, p.Password, t.AccountType, l.PasswordList, l.TreePath, h.HostName, d.FQDN " &
@@ -116,7 +116,7 @@ Namespace Passwordstate
             Dim answer As String
             Dim value = ExtractPasswordValue("Passwords", "PasswordID", r("PasswordID"), "Password", Crypto.AES_Decrypt(r("Password")))
             Try
-                Using client As New TcpClient("127.0.0.1", CInt(ConfigurationManager.AppSettings("AccountHostPort"))) With {.ReceiveTimeout = 30000}
+                Using client As New TcpClient(ConfigurationManager.AppSettings("AccountHostAddress"), CInt(ConfigurationManager.AppSettings("AccountHostPort"))) With {.ReceiveTimeout = 30000}
                     Dim writer As New StreamWriter(client.GetStream()) With {.AutoFlush = True}
                     writer.WriteLine(host & vbTab & r("UserName").ToString() & vbTab & value)
                     answer = If(New StreamReader(client.GetStream()).ReadLine(), "")
