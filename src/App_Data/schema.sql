@@ -80,7 +80,10 @@ CREATE TABLE UserAccounts (
   RecentActivity_Visible NVARCHAR(5) NOT NULL DEFAULT 'True',
   Charts_Visible NVARCHAR(5) NOT NULL DEFAULT 'False',
   PagerStyle NVARCHAR(5) NOT NULL DEFAULT '2',
-  PieChartTheme NVARCHAR(50) NOT NULL DEFAULT 'blueopal'
+  PieChartTheme NVARCHAR(50) NOT NULL DEFAULT 'blueopal',
+  -- The password of the user's exported zips ('' gives a zip encrypted with an empty password); the page removes it from
+  -- the session after each export, so it serves the first export after sign-in.
+  ZipProtection NVARCHAR(100) NOT NULL DEFAULT ''
 );
 
 CREATE TABLE SiteLocations (
