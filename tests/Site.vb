@@ -7,6 +7,7 @@ Public Class Site
     Public Const Root = "http://127.0.0.1:8088", Page = "/passwords/shared/viewpasswords.aspx"
     Public Const ConnectionString = "Data Source=127.0.0.1,14333;Initial Catalog=Passwords;User ID=app;Password=app"
     Public Cookies As New CookieContainer, Status As Integer, Location As String, Body As String = "", Url As String = Page
+    Public Bytes As Byte() ' the last response's body as sent (a download)
 
     ' Signs in through the sign-in stand-in when a user is given.
     Public Sub New(Optional userID As String = Nothing, Optional passwordListID As String = "1")
@@ -29,9 +30,10 @@ Public Class Site
         Catch e As WebException When e.Response IsNot Nothing
             resp = CType(e.Response, HttpWebResponse)
         End Try
-        Using reader As New IO.StreamReader(resp.GetResponseStream())
-            Status = resp.StatusCode : Location = resp.Headers("Location") : Body = reader.ReadToEnd()
+        Using stream = resp.GetResponseStream(), raw As New IO.MemoryStream()
+            stream.CopyTo(raw) : Bytes = raw.ToArray()
         End Using
+        Status = resp.StatusCode : Location = resp.Headers("Location") : Body = New IO.StreamReader(New IO.MemoryStream(Bytes)).ReadToEnd()
         Return Body
     End Function
 
