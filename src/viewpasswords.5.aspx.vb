@@ -405,24 +405,29 @@ Partial Class passwords_Shared_viewpasswords
 
     ' Sets, from the list's column settings, the column checkboxes that LoadUsersPasswordListColumns and the
     ' exports read, and each generic field's label and field type. Each GenericFieldN_Settings value is a
-    ' ';'-separated list of 8 elements: element 0 is the field's label and element 7 its field type. The generic
-    ' fields' URL columns start hidden: LoadUsersPasswordListColumns shows one of them for URL fields.
+    ' ';'-separated list of 8 elements: element 0 is the field's label and element 7 its field type; an empty
+    ' value means the list doesn't use that field. Every generic field's columns start hidden:
+    ' LoadUsersPasswordListColumns then shows the one column that fits each field the list uses.
     Sub ApplyPasswordListColumnSettings()
 
         Dim dt As DataTable = Passwordstate.PasswordList.QueryPasswordListColumns(Session("PasswordListID"))
         Dim labels As TextBox() = {GenericField1_Label, GenericField2_Label, GenericField3_Label, GenericField4_Label, GenericField5_Label, GenericField6_Label, GenericField7_Label, GenericField8_Label, GenericField9_Label, GenericField10_Label}
         Dim fieldTypes As TextBox() = {GenericField1FieldType, GenericField2FieldType, GenericField3FieldType, GenericField4FieldType, GenericField5FieldType, GenericField6FieldType, GenericField7FieldType, GenericField8FieldType, GenericField9FieldType, GenericField10FieldType}
+        Dim inUse As CheckBox() = {GenericField1_Visible, GenericField2_Visible, GenericField3_Visible, GenericField4_Visible, GenericField5_Visible, GenericField6_Visible, GenericField7_Visible, GenericField8_Visible, GenericField9_Visible, GenericField10_Visible}
 
         For Each DR As DataRow In dt.Rows
-            For Each box As CheckBox In New CheckBox() {UserName_Visible, Description_Visible, AccountType_Visible, URL_Visible, Password_Visible, PasswordStrength_Visible, ExpiryDate_Visible, Notes_Visible, GenericField1_Visible, GenericField2_Visible, GenericField3_Visible, GenericField4_Visible, GenericField5_Visible, GenericField6_Visible, GenericField7_Visible, GenericField8_Visible, GenericField9_Visible, GenericField10_Visible}
+            For Each box As CheckBox In New CheckBox() {UserName_Visible, Description_Visible, AccountType_Visible, URL_Visible, Password_Visible, PasswordStrength_Visible, ExpiryDate_Visible, Notes_Visible}
                 box.Checked = True
             Next
             For i As Integer = 0 To 9
-                Dim settings As String() = (DR("GenericField" & (i + 1) & "_Settings").ToString() & ";;;;;;;").Split(";"c)
+                Dim value As String = DR("GenericField" & (i + 1) & "_Settings").ToString()
+                Dim settings As String() = (value & ";;;;;;;").Split(";"c)
+                inUse(i).Checked = value <> ""
                 If settings(0) <> "" Then labels(i).Text = settings(0)
                 fieldTypes(i).Text = settings(7)
-                RadGrid1.MasterTableView.GetColumn("GenericField" & (i + 1) & "URL1").Visible = False
-                RadGrid1.MasterTableView.GetColumn("GenericField" & (i + 1) & "URL2").Visible = False
+                For Each suffix As String In New String() {"", "Password", "Date", "URL1", "URL2"}
+                    RadGrid1.MasterTableView.GetColumn("GenericField" & (i + 1) & suffix).Visible = False
+                Next
             Next
         Next
 
