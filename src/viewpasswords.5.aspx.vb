@@ -404,9 +404,9 @@ Partial Class passwords_Shared_viewpasswords
     End Sub
 
     ' Sets, from the list's column settings, the column checkboxes that LoadUsersPasswordListColumns and the
-    ' exports read, and each generic field's label and field type. Each GenericFieldN_Settings value is a
-    ' ';'-separated list of 8 elements: element 0 is the field's label and element 7 its field type; an empty
-    ' value means the list doesn't use that field. Every generic field's columns start hidden:
+    ' exports read, and each generic field's label, grid headers and field type. Each GenericFieldN_Settings
+    ' value is a ';'-separated list of 8 elements: element 0 is the field's label and element 7 its field type;
+    ' the list uses a field when its GenericFieldN_Visible flag is set. Every generic field's columns start hidden:
     ' LoadUsersPasswordListColumns then shows the one column that fits each field the list uses.
     Sub ApplyPasswordListColumnSettings()
 
@@ -422,11 +422,13 @@ Partial Class passwords_Shared_viewpasswords
             For i As Integer = 0 To 9
                 Dim value As String = DR("GenericField" & (i + 1) & "_Settings").ToString()
                 Dim settings As String() = (value & ";;;;;;;").Split(";"c)
-                inUse(i).Checked = value <> ""
+                inUse(i).Checked = DR("GenericField" & (i + 1) & "_Visible")
                 If settings(0) <> "" Then labels(i).Text = settings(0)
                 fieldTypes(i).Text = settings(7)
                 For Each suffix As String In New String() {"", "Password", "Date", "URL1", "URL2"}
-                    RadGrid1.MasterTableView.GetColumn("GenericField" & (i + 1) & suffix).Visible = False
+                    Dim column = RadGrid1.MasterTableView.GetColumn("GenericField" & (i + 1) & suffix)
+                    column.Visible = False
+                    If settings(0) <> "" Then column.HeaderText = settings(0)
                 Next
             Next
         Next

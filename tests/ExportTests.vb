@@ -45,6 +45,7 @@ Public Class ExportTests
         ' ZipProtection '' (not set for the user): the page still encrypts, with an empty password.
         Dim csv = Unzip(Export("exp" & Tag, ListID, "ExportButton"), "")
         Assert.StartsWith("Title,Description,UserName,", csv(0))
+        Assert.DoesNotContain("Generic Field 2", csv(0)) ' a field the list doesn't show isn't exported
         Assert.Equal(3, csv.Length - 1)
         For Each password In {",password123,", ",summer2019,", ",T7#kq9!Vw2$Lx4pZ,"}
             Assert.Single(csv, Function(l) l.Contains(password))

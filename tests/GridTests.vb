@@ -62,6 +62,7 @@ Public Class GridTests
         Dim browser As New Site("jsmith", "501")
         Dim body = browser.Open(Site.Page)
         Assert.Contains(">1/31/2025</td>", body)
+        Assert.Contains(">Due</a>", body) ' the date column's header is the field's label
         Assert.Equal("Very Poor", Strength(body, "MaskedGenericField1Button", "501"))
         body = browser.PostBack("RadGrid1", "Sort$" & Regex.Match(body, "Sort\$(\d+)&#39;\)"">Title<").Groups(1).Value)
         Assert.Equal("Very Poor", Strength(body, "MaskedGenericField1Button", "501"))
