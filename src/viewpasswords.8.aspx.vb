@@ -106,9 +106,11 @@ Partial Class passwords_Shared_viewpasswords
 
                         Dim UserID As String = Password.QueryPasswordCheckeSettings(Values(0), True)
                         If Session("SQLCheckOutUserID") <> "" Then
-                            If Session("SQLCheckOutUserID").ToString.ToLower = Session("UserID") Then
+                            If Session("SQLCheckOutUserID").ToString.ToLower = Session("UserID").ToString.ToLower Then
                                 ' don't need to check this one out, or show a message on this one, as the user has this password checked out previously
                             Else
+                                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavaScript", "displayPopupMessage('The selected Credential is checked out to another user, and you cannot authenticate with it until it is checked back in.');", True)
+                                Exit Sub
                             End If
                         Else
                             Password.CheckOutPassword(Values(0), Session("PasswordListID"), Session("SQLCheckInHour"), Session("SQLCheckInMin"), Session("SQLLinkID"))
@@ -118,9 +120,11 @@ Partial Class passwords_Shared_viewpasswords
 
                         Dim UserID As String = Password.QueryPasswordCheckeSettings(Values(0), False)
                         If Session("CheckOutUserID") <> "" Then
-                            If Session("CheckOutUserID").ToString.ToLower = Session("UserID") Then
+                            If Session("CheckOutUserID").ToString.ToLower = Session("UserID").ToString.ToLower Then
                                 ' don't need to check this one out, or show a message on this one, as the user has this password checked out previously
                             Else
+                                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavaScript", "displayPopupMessage('The selected Credential is checked out to another user, and you cannot authenticate with it until it is checked back in.');", True)
+                                Exit Sub
                             End If
                         Else
                             Password.CheckOutPassword(Values(0), Session("PasswordListID"), Session("CheckInHour"), Session("CheckInMin"), Session("LinkID"))

@@ -1,7 +1,7 @@
 ' Issue 8: acting on a record of the grid: copy to clipboard, show a password, the row menu. Each test works on a
 ' list of its own (jsmith: Modify) holding one record, so the grid's row r0 is that record and counts are exact.
 ' Row menu items post back as '0:n', n in build order: 0 Check-In, 3 Delete, 4 Expire Password Now,
-' 7 Send Account Heartbeat Request, 9 Toggle Favorite Status.
+' 6 Remote Session Launcher with these Credentials, 7 Send Account Heartbeat Request, 9 Toggle Favorite Status.
 Public Class RecordActionTests
 
     ' Makes the list and its record (a copy of example record 1: administrator / password123 on host web01.example.com,
@@ -80,6 +80,20 @@ Public Class RecordActionTests
         Dim body = OpenList(listID).PostBack("RadGrid1$r0$RadMenu1", "0:0")
         Assert.Contains("displayPopupMessage('Password Checked Back In.');", body)
         Assert.Equal(DBNull.Value, Stored("CheckOutUserID", id))
+    End Sub
+
+    ' A record another user checked out after the page was opened is not launched with: the user is told why.
+    <Fact>
+    Public Sub RemoteSessionWithARecordCheckedOutToAnotherUserIsRefused()
+        Dim listID = "", title = "", id = NewRecord(listID, title)
+        Site.Sql("UPDATE SystemSettings SET BrowserRSL = 'True', RSLMatchingPasswords = 'True'")
+        Site.Sql("UPDATE PasswordLists SET PasswordResetEnabled = 1 WHERE PasswordListID = @p0", listID)
+        Site.Sql("UPDATE Passwords SET RequiresCheckOut = 1 WHERE PasswordID = @p0", id)
+        Dim browser = OpenList(listID)
+        Site.Sql("UPDATE Passwords SET CheckOutUserID = @p1 WHERE PasswordID = @p0", id, "vviewer")
+        Dim body = browser.PostBack("RadGrid1$r0$RadMenu1", "0:6")
+        Assert.Contains("displayPopupMessage('The selected Credential is checked out to another user", body)
+        Assert.DoesNotContain("launchfrompasswordstab", body)
     End Sub
 
     ' The heartbeat asks the account-host stand-in (started with the site) about web01.example.com / administrator.
