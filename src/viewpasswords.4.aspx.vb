@@ -188,6 +188,9 @@ Partial Public Class passwords_Shared_viewpasswords
             CType(ListAdminActionsComboBox.FindItemByText("Save Password List as Template"), RadComboBoxItem).Enabled = False
             ListAdminActionsComboBox.FindItemByText("Save Password List as Template").ToolTip = "You do not have the required permissions to access this feature"
 
+            CType(ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs").ToolTip = "You do not have the required permissions to access this feature"
+
             CType(ListAdminActionsComboBox.FindItemByText("Delete Password List"), RadComboBoxItem).Enabled = False
             ListAdminActionsComboBox.FindItemByText("Delete Password List").ToolTip = "You do not have the required permissions to access this feature"
 
@@ -241,8 +244,7 @@ Partial Public Class passwords_Shared_viewpasswords
             CType(ListAdminActionsComboBox2.FindItemByText("Save Password List as Template"), RadComboBoxItem).Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Save Password List as Template").ToolTip = "You do not have the required permissions to access this feature"
 
-            ' Only the second combo is changed here. For "M" it is re-enabled on both combos
-            ' further down.
+            ' For "M" it is re-enabled on both combos further down.
             CType(ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs"), RadComboBoxItem).Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs").ToolTip = "You do not have the required permissions to access this feature"
 

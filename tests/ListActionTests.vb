@@ -45,14 +45,16 @@ Public Class ListActionTests
         Assert.Contains("alert(""You have not selected any Password records to process."")", body)
     End Sub
 
-    ' The item is disabled for a View user: choosing it does nothing.
+    ' The items are disabled for a View user: choosing them does nothing.
     <Fact>
-    Public Sub ViewUserCannotBulkDelete()
+    Public Sub ViewUserCannotBulkDeleteOrShowTheWebApiIDs()
         Dim t = NewList("V", False, "One")
-        Dim site As New Site(t.User, t.List)
-        site.Open(Site.Page)
-        Choose(site, "ListAdminActionsComboBox", "Bulk Delete Selected Passwords", "RadGrid1$r0$sel", "on")
+        Site.Sql("INSERT INTO FeaturePermissions (FeatureName, UserID) VALUES ('API Permissions', @p0)", t.User)
+        Dim browser As New Site(t.User, t.List)
+        browser.Open(Site.Page)
+        Choose(browser, "ListAdminActionsComboBox", "Bulk Delete Selected Passwords", "RadGrid1$r0$sel", "on")
         Assert.Equal(0, InRecycleBin(t.List))
+        Assert.DoesNotContain("(PasswordListID = ", Choose(browser, "ListAdminActionsComboBox", "Toggle Visibility of Web API IDs"))
     End Sub
 
     <Fact>
