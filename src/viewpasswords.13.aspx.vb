@@ -22,224 +22,226 @@ Partial Class passwords_Shared_viewpasswords
         ' Response.End.
         Dim permissionLevel As String = Passwordstate.PasswordList.QueryPasswordListPermission(Session("PasswordListID"))
 
-        If permissionLevel = "A" Then
+        Try
+            If permissionLevel = "A" Then
 
-            Session("ReportRunning") = True
+                Session("ReportRunning") = True
 
-            Dim dt As DataTable
-            Dim x As Integer = 0
-            ' The array always keeps one spare empty slot at the end. If UserName and URL are
-            ' unchecked, x ends at 2 and the array is {"UserName", "URL", Nothing}. If nothing is
-            ' hidden, it holds a single Nothing.
-            Dim hideColumns(0) As String
+                Dim dt As DataTable
+                Dim x As Integer = 0
+                ' The array always keeps one spare empty slot at the end. If UserName and URL are
+                ' unchecked, x ends at 2 and the array is {"UserName", "URL", Nothing}. If nothing is
+                ' hidden, it holds a single Nothing.
+                Dim hideColumns(0) As String
 
-            If UserName_Visible.Checked = False Then
-                hideColumns(x) = "UserName"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If UserName_Visible.Checked = False Then
+                    hideColumns(x) = "UserName"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If Description_Visible.Checked = False Then
-                hideColumns(x) = "Description"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If Description_Visible.Checked = False Then
+                    hideColumns(x) = "Description"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If AccountType_Visible.Checked = False Then
-                hideColumns(x) = "Account Type"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If AccountType_Visible.Checked = False Then
+                    hideColumns(x) = "Account Type"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            ' Notes visibility is read from the session, not from a checkbox on this page.
-            If Session("Notes_Visible").ToString = False Then
-                hideColumns(x) = "Notes"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                ' Notes visibility is read from the session, not from a checkbox on this page.
+                If Session("Notes_Visible").ToString = False Then
+                    hideColumns(x) = "Notes"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If URL_Visible.Checked = False Then
-                hideColumns(x) = "URL"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If URL_Visible.Checked = False Then
+                    hideColumns(x) = "URL"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If Password_Visible.Checked = False Then
-                hideColumns(x) = "Password"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If Password_Visible.Checked = False Then
+                    hideColumns(x) = "Password"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If ExpiryDate_Visible.Checked = False Then
-                hideColumns(x) = "Expiry Date"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If ExpiryDate_Visible.Checked = False Then
+                    hideColumns(x) = "Expiry Date"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If GenericField1_Visible.Checked = False Then
-                hideColumns(x) = "GenericField1"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If GenericField1_Visible.Checked = False Then
+                    hideColumns(x) = "GenericField1"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If GenericField2_Visible.Checked = False Then
-                hideColumns(x) = "GenericField2"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If GenericField2_Visible.Checked = False Then
+                    hideColumns(x) = "GenericField2"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If GenericField3_Visible.Checked = False Then
-                hideColumns(x) = "GenericField3"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If GenericField3_Visible.Checked = False Then
+                    hideColumns(x) = "GenericField3"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If GenericField4_Visible.Checked = False Then
-                hideColumns(x) = "GenericField4"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If GenericField4_Visible.Checked = False Then
+                    hideColumns(x) = "GenericField4"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If GenericField5_Visible.Checked = False Then
-                hideColumns(x) = "GenericField5"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If GenericField5_Visible.Checked = False Then
+                    hideColumns(x) = "GenericField5"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If GenericField6_Visible.Checked = False Then
-                hideColumns(x) = "GenericField6"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If GenericField6_Visible.Checked = False Then
+                    hideColumns(x) = "GenericField6"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If GenericField7_Visible.Checked = False Then
-                hideColumns(x) = "GenericField7"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If GenericField7_Visible.Checked = False Then
+                    hideColumns(x) = "GenericField7"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If GenericField8_Visible.Checked = False Then
-                hideColumns(x) = "GenericField8"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If GenericField8_Visible.Checked = False Then
+                    hideColumns(x) = "GenericField8"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If GenericField9_Visible.Checked = False Then
-                hideColumns(x) = "GenericField9"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If GenericField9_Visible.Checked = False Then
+                    hideColumns(x) = "GenericField9"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            If GenericField10_Visible.Checked = False Then
-                hideColumns(x) = "GenericField10"
-                x = x + 1
-                ReDim Preserve hideColumns(x)
-            End If
+                If GenericField10_Visible.Checked = False Then
+                    hideColumns(x) = "GenericField10"
+                    x = x + 1
+                    ReDim Preserve hideColumns(x)
+                End If
 
-            Dim ds As DataTable = Password.QueryPasswords(Session("PasswordListID"), "")
+                Dim ds As DataTable = Password.QueryPasswords(Session("PasswordListID"), "")
 
-            'Write out an auditing record - informing that this Admin exported this records information
-            If ds.Rows.Count = 0 Then
+                'Write out an auditing record - informing that this Admin exported this records information
+                If ds.Rows.Count = 0 Then
 
-                'Do Nothing
-            Else
+                    'Do Nothing
+                Else
 
-                ' One "Password Viewed" record is written for each row whose AllowExport is
-                ' "True". This happens before the history is queried. Rows without that flag get
-                ' no per-password record.
-                For Each row As DataRow In ds.Rows()
+                    ' One "Password Viewed" record is written for each row whose AllowExport is
+                    ' "True". This happens before the history is queried. Rows without that flag get
+                    ' no per-password record.
+                    For Each row As DataRow In ds.Rows()
 
-                    If row("AllowExport").ToString = "True" Then
+                        If row("AllowExport").ToString = "True" Then
 
-                        ' Write out an auditing record - informing that this Admin exported this records information
-                        Dim auditing As String = HttpContext.Current.Session("FirstName") & " " & HttpContext.Current.Session("Surname") & " (" & HttpContext.Current.Session("UserID") & ") run the 'All Password History Report', resulting in the viewing of the password for '" & row("Title").ToString & "' (" & Session("PasswordList") & "). "
-                        Dim temp As String = "(Title = " & row("Title").ToString
+                            ' Write out an auditing record - informing that this Admin exported this records information
+                            Dim auditing As String = HttpContext.Current.Session("FirstName") & " " & HttpContext.Current.Session("Surname") & " (" & HttpContext.Current.Session("UserID") & ") run the 'All Password History Report', resulting in the viewing of the password for '" & row("Title").ToString & "' (" & Session("PasswordList") & "). "
+                            Dim temp As String = "(Title = " & row("Title").ToString
 
-                        If row("UserName").ToString <> "" Then
-                            temp += ", UserName = " & row("UserName").ToString
+                            If row("UserName").ToString <> "" Then
+                                temp += ", UserName = " & row("UserName").ToString
+                            End If
+
+                            If row("Description").ToString <> "" Then
+                                temp += ", Description = " & row("Description").ToString
+                            End If
+
+                            auditing += temp & ")."
+
+                            Audit.AddAuditing("Password Viewed", auditing, Session("PasswordListID"), row("PasswordID"))
+
                         End If
 
-                        If row("Description").ToString <> "" Then
-                            temp += ", Description = " & row("Description").ToString
-                        End If
+                    Next row
 
-                        auditing += temp & ")."
+                End If
 
-                        Audit.AddAuditing("Password Viewed", auditing, Session("PasswordListID"), row("PasswordID"))
+                ' Now write out an auditing record, so we know who exported password history records and why 
+                Audit.AddAuditing("Password History Exported", HttpContext.Current.Session("FirstName") & " " & HttpContext.Current.Session("Surname") & " (" & HttpContext.Current.Session("UserID") & ") exported the Password History for Password List '" & Session("PasswordList") & "' to a csv file.", Session("PasswordListID"), 0)
 
+
+                ' The summary audit above is written even when this query returns no rows and no file
+                ' is produced.
+                dt = PasswordHistory.QueryPasswordHistoryForExport(Session("PasswordListID"))
+
+                If dt.Rows.Count = 0 Then
+
+                    'no records found to display
+
+                Else
+
+                    Dim serverPath As String = Request.PhysicalApplicationPath
+                    Dim sCSV As String = Password.CreateCSVStringForExport(dt, GenericField1_Label.Text, GenericField2_Label.Text, GenericField3_Label.Text, GenericField4_Label.Text, GenericField5_Label.Text, GenericField6_Label.Text, GenericField7_Label.Text, GenericField8_Label.Text, GenericField9_Label.Text, GenericField10_Label.Text, True, hideColumns)
+                    Dim userName As String = Session("UserID").Replace("\", "-")
+
+                    If File.Exists(serverPath & "upload\results-" & userName & ".csv") Then
+                        File.Delete(serverPath & "upload\results-" & userName & ".csv")
                     End If
 
-                Next row
+                    ' The CSV is written to disk because the zip library adds it from a file path.
+                    File.WriteAllText(serverPath & "upload\results-" & userName & ".csv", sCSV)
 
-            End If
+                    Try
+                        Response.Clear()
+                        ' Output is not buffered, so the zip is streamed to the client as it is saved.
+                        Response.BufferOutput = False
+                        ' The name uses year, abbreviated month, day and 24-hour time down to seconds.
+                        Dim ZipFileToCreate As String = String.Format("results-{0}.zip", DateTime.Now.ToString("yyyy-MMM-dd-HHmmss"))
+                        Response.ContentType = "application/zip"
+                        Response.AddHeader("content-disposition", "inline; filename=""" & ZipFileToCreate & """")
 
-            ' Now write out an auditing record, so we know who exported password history records and why 
-            Audit.AddAuditing("Password History Exported", HttpContext.Current.Session("FirstName") & " " & HttpContext.Current.Session("Surname") & " (" & HttpContext.Current.Session("UserID") & ") exported the Password History for Password List '" & Session("PasswordList") & "' to a csv file.", Session("PasswordListID"), 0)
-
-
-            ' The summary audit above is written even when this query returns no rows and no file
-            ' is produced.
-            dt = PasswordHistory.QueryPasswordHistoryForExport(Session("PasswordListID"))
-
-            If dt.Rows.Count = 0 Then
-
-                'no records found to display
-
-            Else
-
-                Dim serverPath As String = Server.MapPath("~")
-                Dim sCSV As String = Password.CreateCSVStringForExport(dt, GenericField1_Label.Text, GenericField2_Label.Text, GenericField3_Label.Text, GenericField4_Label.Text, GenericField5_Label.Text, GenericField6_Label.Text, GenericField7_Label.Text, GenericField8_Label.Text, GenericField9_Label.Text, GenericField10_Label.Text, True, hideColumns)
-                Dim userName As String = Session("UserID").Replace("\", "-")
-
-                If File.Exists(serverPath & "upload\results-" & userName & ".csv") Then
-                    File.Delete(serverPath & "upload\results-" & userName & ".csv")
-                End If
-
-                ' The CSV is written to disk because the zip library adds it from a file path.
-                File.WriteAllText(serverPath & "\upload\results-" & userName & ".csv", sCSV)
-
-                Response.Clear()
-                ' Output is not buffered, so the zip is streamed to the client as it is saved.
-                Response.BufferOutput = False
-                ' The name uses year, abbreviated month, day and 24-hour time down to seconds.
-                Dim ZipFileToCreate As String = String.Format("results-{0}.zip", DateTime.Now.ToString("yyyy-MMM-dd-HHmmss"))
-                Response.ContentType = "application/zip"
-                Response.AddHeader("content-disposition", "inline; filename=""" & ZipFileToCreate & """")
-
-                If File.Exists(serverPath & "upload\results-" & userName & ".csv") Then
-                    Using zip As ZipFile = New ZipFile
-                        ' The zip password is read from the session here and removed further down
-                        ' once this handler finishes. Each protection value therefore serves one
-                        ' export.
-                        zip.Password = Session("ZipProtection")
-                        ' When FIPSMode is True, the encryption setting is left unchanged. Only
-                        ' the non-FIPS branch applies WinZipAes256.
-                        If System.Web.HttpContext.Current.Session("FIPSMode") = True Then
-                        Else
-                            zip.Encryption = EncryptionAlgorithm.WinZipAes256
+                        If File.Exists(serverPath & "upload\results-" & userName & ".csv") Then
+                            Using zip As ZipFile = New ZipFile
+                                ' The zip password is read from the session here and removed further down
+                                ' once this handler finishes. Each protection value therefore serves one
+                                ' export.
+                                zip.Password = Session("ZipProtection")
+                                ' WinZipAes256 in FIPS mode too: the zip library's AES is a FIPS-validated
+                                ' one.
+                                zip.Encryption = EncryptionAlgorithm.WinZipAes256
+                                ' An empty directory path places the CSV at the root of the zip.
+                                zip.AddFile(serverPath & "upload\results-" & userName & ".csv", "")
+                                zip.Save(Response.OutputStream)
+                            End Using
                         End If
-                        ' An empty directory path places the CSV at the root of the zip.
-                        zip.AddFile(serverPath & "upload\results-" & userName & ".csv", "")
-                        zip.Save(Response.OutputStream)
-                    End Using
+
+                    Finally
+                        ' The plain CSV is deleted after zipping, even when zipping fails, so only the
+                        ' password-protected zip leaves the server.
+                        If File.Exists(serverPath & "upload\results-" & userName & ".csv") Then
+                            File.Delete(serverPath & "upload\results-" & userName & ".csv")
+                        End If
+                    End Try
+
                 End If
 
-
-                ' The plain CSV is deleted after zipping, so only the password-protected zip
-                ' leaves the server.
-                If File.Exists(serverPath & "upload\results-" & userName & ".csv") Then
-                    File.Delete(serverPath & "upload\results-" & userName & ".csv")
-                End If
+                dt.Dispose()
 
             End If
+        Finally
+            ' Runs even when the export fails, so the zip password and the report flag don't outlive this request.
+            Session.Remove("ZipProtection")
 
-            dt.Dispose()
-
-        End If
-
-        Session.Remove("ZipProtection")
-
-        Session("ReportRunning") = False
+            Session("ReportRunning") = False
+        End Try
 
         ' Response.End stops the rest of the page from rendering, so the client receives only the
         ' zip. It runs for every caller, including those without "A" permission. Any code placed

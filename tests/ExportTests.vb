@@ -61,10 +61,30 @@ Public Class ExportTests
     End Sub
 
     <Fact>
+    Public Sub ZipIsAesEncryptedInFipsModeToo()
+        Site.Sql("UPDATE SystemSettings SET FIPSMode = 'True'")
+        Using zip = ZipFile.Read(New IO.MemoryStream(Export("zip" & Tag, ListID, "ExportButton").Bytes))
+            Assert.Equal(EncryptionAlgorithm.WinZipAes256, zip.Entries.Single().Encryption)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UserWithoutAdminPermissionGetsNoExport()
         Dim site = Export("jsmith", "1", "ExportButton")
         Assert.Equal(200, site.Status)
         Assert.Empty(site.Bytes)
+    End Sub
+
+    ' The history export zips a CSV it writes to the upload folder. It leaves no CSV there, even when the zip fails (a
+    ' session's second export: the page removed the zip password after the first).
+    <Fact>
+    Public Sub HistoryExportGivesAZipAndLeavesNoCsvOnTheServer()
+        Site.Sql("INSERT INTO PasswordHistory (PasswordID, PasswordListID, Title, Password, DateChanged) SELECT PasswordID, PasswordListID, Title, Password, CURRENT_TIMESTAMP FROM Passwords WHERE PasswordListID = @p0", ListID)
+        Dim browser = Export("exp" & Tag, ListID, "ExportHistoryButton")
+        Assert.Equal(4, Unzip(browser, "").Length)
+        browser.Open(Site.Page)
+        browser.PostBack("ExportHistoryButton", "")
+        Assert.False(IO.File.Exists("../../src/upload/results-exp" & Tag & ".csv"))
     End Sub
 
     <Fact>
