@@ -384,7 +384,7 @@ Partial Public Class passwords_Shared_viewpasswords
 
             If reader.HasRows Then
                 While reader.Read
-                    badPasswordsArray.Add(reader("BadPassword").ToString())
+                    badPasswordsArray.Add(LCase(reader("BadPassword").ToString()))
                 End While
             End If
         End Using

@@ -68,17 +68,18 @@ Partial Class passwords_Shared_viewpasswords
                         Dim GenericField10Array() As String = New String(7) {"", "", "", "", "", "", "", ""}
 
                         ' Each settings column is a ';'-separated list. Element 7 is what is later
-                        ' passed to ExtractGenericFieldValue for that field.
-                        GenericField1Array = sdr("GenericField1_Settings").ToString().Split(";"c)
-                        GenericField2Array = sdr("GenericField2_Settings").ToString().Split(";"c)
-                        GenericField3Array = sdr("GenericField3_Settings").ToString().Split(";"c)
-                        GenericField4Array = sdr("GenericField4_Settings").ToString().Split(";"c)
-                        GenericField5Array = sdr("GenericField5_Settings").ToString().Split(";"c)
-                        GenericField6Array = sdr("GenericField6_Settings").ToString().Split(";"c)
-                        GenericField7Array = sdr("GenericField7_Settings").ToString().Split(";"c)
-                        GenericField8Array = sdr("GenericField8_Settings").ToString().Split(";"c)
-                        GenericField9Array = sdr("GenericField9_Settings").ToString().Split(";"c)
-                        GenericField10Array = sdr("GenericField10_Settings").ToString().Split(";"c)
+                        ' passed to ExtractGenericFieldValue for that field; the seven separators added
+                        ' give empty elements for a missing or shorter value.
+                        GenericField1Array = (sdr("GenericField1_Settings").ToString() & ";;;;;;;").Split(";"c)
+                        GenericField2Array = (sdr("GenericField2_Settings").ToString() & ";;;;;;;").Split(";"c)
+                        GenericField3Array = (sdr("GenericField3_Settings").ToString() & ";;;;;;;").Split(";"c)
+                        GenericField4Array = (sdr("GenericField4_Settings").ToString() & ";;;;;;;").Split(";"c)
+                        GenericField5Array = (sdr("GenericField5_Settings").ToString() & ";;;;;;;").Split(";"c)
+                        GenericField6Array = (sdr("GenericField6_Settings").ToString() & ";;;;;;;").Split(";"c)
+                        GenericField7Array = (sdr("GenericField7_Settings").ToString() & ";;;;;;;").Split(";"c)
+                        GenericField8Array = (sdr("GenericField8_Settings").ToString() & ";;;;;;;").Split(";"c)
+                        GenericField9Array = (sdr("GenericField9_Settings").ToString() & ";;;;;;;").Split(";"c)
+                        GenericField10Array = (sdr("GenericField10_Settings").ToString() & ";;;;;;;").Split(";"c)
 
                         TreePath = ""
                         ' This keeps the separator from doubling at the root. For list "Servers",
