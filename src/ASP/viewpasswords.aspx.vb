@@ -1,350 +1,191 @@
-Imports System.Web
+Imports System.Reflection
 Imports System.Web.UI
-Imports System.Web.UI.WebControls
-Imports System.Globalization
-Imports Telerik.Web.UI
 
 Namespace ASP
+
+    <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Partial Public Class passwords_shared_viewpasswords_aspx
         Inherits Global.passwords_Shared_viewpasswords
 
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control375() As Telerik.Web.UI.GridTemplateColumn
-            Dim ctrl As Telerik.Web.UI.GridTemplateColumn = New Telerik.Web.UI.GridTemplateColumn()
-            ctrl.ItemTemplate = New System.Web.UI.CompiledBindableTemplateBuilder(New System.Web.UI.BuildTemplateMethod(AddressOf Me.__BuildControl__control376), Nothing)
-            ctrl.DataField = "GenericField6"
-            ctrl.UniqueName = "GenericField6Password"
-            ctrl.SortExpression = "GenericField6"
-            ctrl.HeaderText = "Field 6"
-            ctrl.DataType = GetType(String)
-            ctrl.AutoPostBackOnFilter = True
-            ctrl.CurrentFilterFunction = Telerik.Web.UI.GridKnownFunction.Contains
-            Return ctrl
-        End Function
+        Private Shared __initialized As Boolean
+
+        Private Shared __stringResource As Object
+
+        Private Shared __fileDependencies As Object
+
+        Private Shared __PageInspector_SetTraceDataMethod As MethodInfo = __PageInspector_LoadHelper("SetTraceData")
+
+        Private Shared __PageInspector_BeginRenderTracingMethod As MethodInfo = __PageInspector_LoadHelper("BeginRenderTracing")
+
+        Private Shared __PageInspector_EndRenderTracingMethod As MethodInfo = __PageInspector_LoadHelper("EndRenderTracing")
 
         <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control383() As System.Web.UI.DataBoundLiteralControl
-            Dim ctrl As System.Web.UI.DataBoundLiteralControl = New System.Web.UI.DataBoundLiteralControl(3, 2)
-            ctrl.TemplateControl = Me
-            ctrl.SetStaticString(0, vbCrLf & "                                         <a href=""javascript: MM_openBrWindow('")
-            ctrl.SetStaticString(1, "');"" onmouseover=""status=''; return true;"" style=""display: ")
-            ctrl.SetStaticString(2, ";"">" & vbCrLf & "                                                ")
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control383
-            Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 102771, 289, False})
-            Return ctrl
-        End Function
-
-        Public Sub __DataBind__control383(ByVal sender As Object, ByVal e As System.EventArgs)
-            Dim Container As Telerik.Web.UI.GridItem
-            Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
-            Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            target.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField6")))
-            target.SetDataBoundString(1, System.Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "GenericField6").ToString()) = "", "none", "block"), CultureInfo.CurrentCulture))
+        Public Sub New()
+            MyBase.New()
+            Me.AppRelativeVirtualPath = "~/passwords/shared/viewpasswords.aspx"
+            If Not __initialized Then
+                __stringResource = Me.ReadStringResource()
+                Dim dependencies(1) As String
+                dependencies(0) = "~/passwords/shared/viewpasswords.aspx"
+                dependencies(1) = "~/passwords/shared/viewpasswords.aspx.vb"
+                __fileDependencies = Me.GetWrappedFileDependencies(dependencies)
+                __initialized = True
+            End If
+            Me.Server.ScriptTimeout = 30000000
         End Sub
 
-        Private Shared Function EncodeForScriptLink(ByVal value As Object) As String
-            Dim text As String = System.Convert.ToString(value, CultureInfo.CurrentCulture)
-            Return HttpUtility.HtmlAttributeEncode(HttpUtility.JavaScriptStringEncode(text).Replace("%", "\x25"))
-        End Function
+        Protected Overrides ReadOnly Property SupportAutoEvents() As Boolean
+            Get
+                Return False
+            End Get
+        End Property
 
         <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control384() As System.Web.UI.WebControls.Image
-            Dim ctrl As System.Web.UI.WebControls.Image = New System.Web.UI.WebControls.Image()
-            ctrl.TemplateControl = Me
-            ctrl.ApplyStyleSheetSkin(Me)
-            ctrl.ID = "LaunchURLImageGen6"
-            ctrl.BorderWidth = New System.Web.UI.WebControls.Unit(0.0R, System.Web.UI.WebControls.UnitType.Pixel)
-            ctrl.ImageUrl = "/images/black-internet-16.png"
-            CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("Style", "vertical-align: text-top;")
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control384
-            Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 103113, 257, False})
-            Return ctrl
+        Private Function __BuildControl__control2() As LiteralControl
+            Dim __ctrl As LiteralControl = New LiteralControl(vbCrLf & vbCrLf & "<!DOCTYPE html>" & vbCrLf & vbCrLf & "<html>" & vbCrLf)
+            Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 240, 31, True})
+            Return __ctrl
         End Function
 
-        Public Sub __DataBinding__control384(ByVal sender As Object, ByVal e As System.EventArgs)
-            Dim Container As Telerik.Web.UI.GridItem
-            Dim target As System.Web.UI.WebControls.Image = CType(sender, System.Web.UI.WebControls.Image)
-            Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            CType(target, System.Web.UI.IAttributeAccessor).SetAttribute("title", System.Convert.ToString(HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "GenericField6").ToString()), CultureInfo.CurrentCulture))
+        Private Shared Function __PageInspector_LoadHelper(ByVal helperName As String) As MethodInfo
+            Dim helperType As Type = Type.GetType("Microsoft.WebTools.BrowserLink.Runtime.WebForms.TraceHelpers, Microsoft.WebTools.BrowserLink.Tracing, Version=16.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a", False, False)
+            If helperType IsNot Nothing Then
+                Return helperType.GetMethod(helperName)
+            Else
+                Return Nothing
+            End If
+        End Function
+
+        Private Sub __PageInspector_SetTraceData(ByVal ParamArray parameters As Object())
+            If __PageInspector_SetTraceDataMethod IsNot Nothing Then
+                __PageInspector_SetTraceDataMethod.Invoke(Nothing, parameters)
+            End If
         End Sub
 
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control385() As System.Web.UI.LiteralControl
-            Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl(vbCrLf & "                                         </a>" & vbCrLf & "                                        ")
-            ctrl.TemplateControl = Me
-            Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 103370, 89, True})
-            Return ctrl
-        End Function
+        Private Sub __PageInspector_BeginRenderTracing(ByVal ParamArray parameters As Object())
+            If __PageInspector_BeginRenderTracingMethod IsNot Nothing Then
+                __PageInspector_BeginRenderTracingMethod.Invoke(Nothing, parameters)
+            End If
+        End Sub
 
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control386() As System.Web.UI.WebControls.Image
-            Dim ctrl As System.Web.UI.WebControls.Image = New System.Web.UI.WebControls.Image()
-            ctrl.TemplateControl = Me
-            ctrl.ApplyStyleSheetSkin(Me)
-            ctrl.ID = "URLFillerGen6"
-            ctrl.BorderWidth = New System.Web.UI.WebControls.Unit(0.0R, System.Web.UI.WebControls.UnitType.Pixel)
-            ctrl.ImageUrl = "~/images/spacer.gif"
-            CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("title", "")
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control386
-            Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 103459, 248, False})
-            Return ctrl
-        End Function
-
-        Public Sub __DataBinding__control386(ByVal sender As Object, ByVal e As System.EventArgs)
-            Dim Container As Telerik.Web.UI.GridItem
-            Dim target As System.Web.UI.WebControls.Image = CType(sender, System.Web.UI.WebControls.Image)
-            Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            target.Visible = CBool(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "GenericField6").ToString()) = "", "True", "False"))
+        Private Sub __PageInspector_EndRenderTracing(ByVal ParamArray parameters As Object())
+            If __PageInspector_EndRenderTracingMethod IsNot Nothing Then
+                __PageInspector_EndRenderTracingMethod.Invoke(Nothing, parameters)
+            End If
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control387() As System.Web.UI.LiteralControl
-            Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl(vbCrLf & "                                        ")
-            ctrl.TemplateControl = Me
-            Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 103707, 42, True})
-            Return ctrl
+        Private Function __BuildControl__control3() As HtmlControls.HtmlLink
+            Dim __ctrl As HtmlControls.HtmlLink = New HtmlControls.HtmlLink()
+            __ctrl.Href = "~/App_Themes/stylesheet-8000.css"
+            CType(__ctrl, IAttributeAccessor).SetAttribute("rel", "stylesheet")
+            CType(__ctrl, IAttributeAccessor).SetAttribute("type", "text/css")
+            Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 309, 81, False})
+            Return __ctrl
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
-        Private Sub __BuildControl__control382(ByVal __ctrl As System.Web.UI.Control)
-            Dim linkLiteral As System.Web.UI.DataBoundLiteralControl = Me.__BuildControl__control383()
-            Dim launchImage As System.Web.UI.WebControls.Image
-            Dim closeLiteral As System.Web.UI.LiteralControl
-            Dim fillerImage As System.Web.UI.WebControls.Image
-            Dim endLiteral As System.Web.UI.LiteralControl
-            Dim parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
-            parser.AddParsedSubObject(linkLiteral)
-            launchImage = Me.__BuildControl__control384()
-            parser.AddParsedSubObject(launchImage)
-            closeLiteral = Me.__BuildControl__control385()
-            parser.AddParsedSubObject(closeLiteral)
-            fillerImage = Me.__BuildControl__control386()
-            parser.AddParsedSubObject(fillerImage)
-            endLiteral = Me.__BuildControl__control387()
-            parser.AddParsedSubObject(endLiteral)
+        Private Function __BuildControl__control4() As HtmlControls.HtmlLink
+            Dim __ctrl As HtmlControls.HtmlLink = New HtmlControls.HtmlLink()
+            __ctrl.Href = "~/App_Themes/Menu.Metro.css"
+            CType(__ctrl, IAttributeAccessor).SetAttribute("rel", "stylesheet")
+            CType(__ctrl, IAttributeAccessor).SetAttribute("type", "text/css")
+            Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 396, 76, False})
+            Return __ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControl__control5() As HtmlControls.HtmlLink
+            Dim __ctrl As HtmlControls.HtmlLink = New HtmlControls.HtmlLink()
+            __ctrl.Href = "~/App_Themes/DataViz/2016.3.914/kendo.dataviz.min.css"
+            CType(__ctrl, IAttributeAccessor).SetAttribute("rel", "stylesheet")
+            CType(__ctrl, IAttributeAccessor).SetAttribute("type", "text/css")
+            Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 478, 102, False})
+            Return __ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControl__control6() As LiteralControl
+            Dim __ctrl As LiteralControl = New LiteralControl(vbCrLf &
+                "    <script type=""text/javascript"" src=""/App_JScript/jquery-3.4.1.min.js""></script>" & vbCrLf &
+                "    <script type=""text/javascript"" src=""/App_JScript/xss.js""></script>" & vbCrLf &
+                "    <script type=""text/javascript"" src=""/App_JScript/cs_library-8806.min.js""></script>" & vbCrLf &
+                "    <script type=""text/javascript"" src=""/App_JScript/clipboard.min.js""></script>" & vbCrLf &
+                "    <script type=""text/javascript"" src=""/App_JScript/DataViz/2016.3.914/kendo.dataviz.min.js""></script>" & vbCrLf &
+                "    ")
+            Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 580, 438, True})
+            Return __ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControl__control7() As HtmlControls.HtmlTitle
+            Dim __ctrl As HtmlControls.HtmlTitle = New HtmlControls.HtmlTitle()
+            Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 1018, 15, False})
+            Return __ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControllitHead() As WebControls.Literal
+            Dim __ctrl As WebControls.Literal = New WebControls.Literal()
+            Me.litHead = __ctrl
+            __ctrl.ID = "litHead"
+            Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 1035, 43, False})
+            Return __ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControl__control8() As Global.Telerik.Web.UI.RadCodeBlock
+            Dim __ctrl As Global.Telerik.Web.UI.RadCodeBlock = New Global.Telerik.Web.UI.RadCodeBlock()
+            __ctrl.SetRenderMethodDelegate(New RenderMethod(AddressOf Me.__Render__control8))
+            Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 1080, 980, False})
+            Return __ctrl
+        End Function
+
+        Private Sub __Render__control8(ByVal __w As HtmlTextWriter, ByVal parameterContainer As Control)
+            Me.__PageInspector_BeginRenderTracing(New Object() {__w, "/Passwordstate8/passwords/shared/viewpasswords.aspx", 1117, 349, True})
+            Me.WriteUTF8ResourceString(__w, 0, 349, True)
+            Me.__PageInspector_EndRenderTracing(New Object() {__w})
+            Me.__PageInspector_BeginRenderTracing(New Object() {__w, "/Passwordstate8/passwords/shared/viewpasswords.aspx", 1466, 131, False})
+            __w.Write(Global.Telerik.Web.SkinRegistrar.GetWebResourceUrl(Me.Page, GetType(Global.Telerik.Web.UI.RadGrid), "Telerik.Web.UI.Skins.Metro.Common.radActionsSprite.png"))
+            Me.__PageInspector_EndRenderTracing(New Object() {__w})
+            Me.__PageInspector_BeginRenderTracing(New Object() {__w, "/Passwordstate8/passwords/shared/viewpasswords.aspx", 1597, 440, True})
+            Me.WriteUTF8ResourceString(__w, 349, 440, True)
+            Me.__PageInspector_EndRenderTracing(New Object() {__w})
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control381() As Telerik.Web.UI.GridTemplateColumn
-            Dim ctrl As Telerik.Web.UI.GridTemplateColumn = New Telerik.Web.UI.GridTemplateColumn()
-            ctrl.ItemTemplate = New System.Web.UI.CompiledBindableTemplateBuilder(New System.Web.UI.BuildTemplateMethod(AddressOf Me.__BuildControl__control382), Nothing)
-            ctrl.DataField = "GenericField6"
-            ctrl.UniqueName = "GenericField6URL1"
-            ctrl.SortExpression = "GenericField6"
-            ctrl.HeaderText = "Field 6"
-            ctrl.DataType = GetType(String)
-            ctrl.AutoPostBackOnFilter = True
-            ctrl.CurrentFilterFunction = Telerik.Web.UI.GridKnownFunction.Contains
-            ctrl.HeaderStyle.HorizontalAlign = System.Web.UI.WebControls.HorizontalAlign.Center
-            ctrl.ItemStyle.HorizontalAlign = System.Web.UI.WebControls.HorizontalAlign.Center
-            Return ctrl
+        Private Function __BuildControl__control9() As LiteralControl
+            Dim __ctrl As LiteralControl = New LiteralControl(vbCrLf &
+                "<style type=""text/css"">" & vbCrLf &
+                "    " & vbCrLf &
+                "   #searchSubmit1{  " & vbCrLf &
+                "       margin-top: 2px;" & vbCrLf &
+                "       position: absolute;" & vbCrLf &
+                vbTab & "   margin-left: -21px !important;" & vbCrLf &
+                vbTab & "   " & vbCrLf &
+                "   } " & vbCrLf &
+                vbCrLf &
+                "   .rcbSeparator" & vbCrLf &
+                "     {" & vbCrLf &
+                "         height: 2px !important;" & vbCrLf &
+                "     }" & vbCrLf &
+                "   " & vbCrLf &
+                "   /* When hovering over a bar, Kendo dynamically adds a bar as the last child of the SVG element that works as an overlay. So, effectively, we're hovering over the last (dynamically added) child */   " & vbCrLf &
+                "   svg > path:last-child {cursor:pointer;}" & vbCrLf &
+                "   svg {cursor:default}" & vbCrLf &
+                "</style>" & vbCrLf)
+            Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 2060, 514, True})
+            Return __ctrl
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control390() As System.Web.UI.DataBoundLiteralControl
-            Dim ctrl As System.Web.UI.DataBoundLiteralControl = New System.Web.UI.DataBoundLiteralControl(3, 2)
-            ctrl.TemplateControl = Me
-            ctrl.SetStaticString(0, vbCrLf & "                                            <a href=""javascript: MM_openBrWindow('")
-            ctrl.SetStaticString(1, "');"" class=""GridHyperlink"" onmouseover=""status=''; return true;"">" & vbCrLf & "                                                ")
-            ctrl.SetStaticString(2, "</a>" & vbCrLf & "                                        ")
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control390
-            Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 104149, 471, False})
-            Return ctrl
-        End Function
-
-        Public Sub __DataBind__control390(ByVal sender As Object, ByVal e As System.EventArgs)
-            Dim Container As Telerik.Web.UI.GridItem
-            Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
-            Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            target.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField6")))
-            target.SetDataBoundString(1, System.Convert.ToString(IIf(CObj(HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "GenericField6").ToString())) Is DBNull.Value Or DataBinder.Eval(Container.DataItem, "GenericField6").ToString() = "", "&nbsp;", HttpUtility.HtmlEncode(Me.Eval("GenericField6"))), CultureInfo.CurrentCulture))
-        End Sub
-
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Sub __BuildControl__control389(ByVal __ctrl As System.Web.UI.Control)
-            Dim linkLiteral As System.Web.UI.DataBoundLiteralControl = Me.__BuildControl__control390()
-            Dim parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
-            parser.AddParsedSubObject(linkLiteral)
-        End Sub
-
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control388() As Telerik.Web.UI.GridTemplateColumn
-            Dim ctrl As Telerik.Web.UI.GridTemplateColumn = New Telerik.Web.UI.GridTemplateColumn()
-            ctrl.ItemTemplate = New System.Web.UI.CompiledBindableTemplateBuilder(New System.Web.UI.BuildTemplateMethod(AddressOf Me.__BuildControl__control389), Nothing)
-            ctrl.DataField = "GenericField6"
-            ctrl.UniqueName = "GenericField6URL2"
-            ctrl.SortExpression = "GenericField6"
-            ctrl.HeaderText = "Field 6"
-            ctrl.DataType = GetType(String)
-            ctrl.AutoPostBackOnFilter = True
-            ctrl.CurrentFilterFunction = Telerik.Web.UI.GridKnownFunction.Contains
-            Return ctrl
-        End Function
-
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control391() As Telerik.Web.UI.GridDateTimeColumn
-            Dim ctrl As Telerik.Web.UI.GridDateTimeColumn = New Telerik.Web.UI.GridDateTimeColumn()
-            ctrl.DataField = "GenericField6"
-            ctrl.UniqueName = "GenericField6Date"
-            ctrl.SortExpression = "GenericField6"
-            ctrl.HeaderText = "Field 6"
-            ctrl.DataType = GetType(System.DateTime)
-            ctrl.ConvertEmptyStringToNull = True
-            ctrl.ItemStyle.Width = New System.Web.UI.WebControls.Unit(140.0R, System.Web.UI.WebControls.UnitType.Pixel)
-            ctrl.HeaderStyle.Width = New System.Web.UI.WebControls.Unit(140.0R, System.Web.UI.WebControls.UnitType.Pixel)
-            ctrl.FilterControlWidth = New System.Web.UI.WebControls.Unit(110.0R, System.Web.UI.WebControls.UnitType.Pixel)
-            ctrl.AutoPostBackOnFilter = False
-            ctrl.CurrentFilterFunction = Telerik.Web.UI.GridKnownFunction.Contains
-            Return ctrl
-        End Function
-
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control394() As System.Web.UI.DataBoundLiteralControl
-            Dim ctrl As System.Web.UI.DataBoundLiteralControl = New System.Web.UI.DataBoundLiteralControl(2, 1)
-            ctrl.TemplateControl = Me
-            ctrl.SetStaticString(0, vbCrLf & "                                            ")
-            ctrl.SetStaticString(1, vbCrLf & "                                        ")
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control394
-            Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 105577, 219, False})
-            Return ctrl
-        End Function
-
-        Public Sub __DataBind__control394(ByVal sender As Object, ByVal e As System.EventArgs)
-            Dim Container As Telerik.Web.UI.GridItem
-            Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
-            Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            target.SetDataBoundString(0, System.Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "GenericField7").ToString()) = "", "&nbsp;", HttpUtility.HtmlEncode(Me.Eval("GenericField7").ToString())), CultureInfo.CurrentCulture))
-        End Sub
-
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Sub __BuildControl__control393(ByVal __ctrl As System.Web.UI.Control)
-            Dim valueLiteral As System.Web.UI.DataBoundLiteralControl = Me.__BuildControl__control394()
-            Dim parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
-            parser.AddParsedSubObject(valueLiteral)
-        End Sub
-
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control392() As Telerik.Web.UI.GridTemplateColumn
-            Dim ctrl As Telerik.Web.UI.GridTemplateColumn = New Telerik.Web.UI.GridTemplateColumn()
-            ctrl.ItemTemplate = New System.Web.UI.CompiledBindableTemplateBuilder(New System.Web.UI.BuildTemplateMethod(AddressOf Me.__BuildControl__control393), Nothing)
-            ctrl.DataField = "GenericField7"
-            ctrl.UniqueName = "GenericField7"
-            ctrl.SortExpression = "GenericField7"
-            ctrl.HeaderText = "Field 7"
-            ctrl.DataType = GetType(String)
-            ctrl.AutoPostBackOnFilter = True
-            ctrl.CurrentFilterFunction = Telerik.Web.UI.GridKnownFunction.Contains
-            Return ctrl
-        End Function
-
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control397() As System.Web.UI.LiteralControl
-            Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl(vbCrLf & "                                            ")
-            ctrl.TemplateControl = Me
-            Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 106243, 46, True})
-            Return ctrl
-        End Function
-
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control399() As System.Web.UI.DataBoundLiteralControl
-            Dim ctrl As System.Web.UI.DataBoundLiteralControl = New System.Web.UI.DataBoundLiteralControl(1, 1)
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control399
-            Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 107084, 51, False})
-            Return ctrl
-        End Function
-
-        Public Sub __DataBind__control399(ByVal sender As Object, ByVal e As System.EventArgs)
-            Dim Container As Telerik.Web.UI.GridItem
-            Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
-            Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            target.SetDataBoundString(0, System.Convert.ToString(MaskPassword(Me.Eval("GenericField7").ToString()), CultureInfo.CurrentCulture))
-        End Sub
-
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control398() As System.Web.UI.WebControls.LinkButton
-            Dim ctrl As System.Web.UI.WebControls.LinkButton = New System.Web.UI.WebControls.LinkButton()
-            ctrl.TemplateControl = Me
-            ctrl.ApplyStyleSheetSkin(Me)
-            ctrl.ID = "MaskedGenericField7Button"
-            ctrl.CssClass = "wordwrap"
-            ctrl.ToolTip = "Click to Show or Hide Password"
-            ctrl.OnClientClick = "initiateShowHidePassword(this.id, this.innerHTML); return false;"
-            CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("Style", "margin-right: 13px; float: left; text-decoration: none; color: #777777; padding-right: 3px;")
-            Dim maskedLiteral As System.Web.UI.DataBoundLiteralControl = Me.__BuildControl__control399()
-            Dim parser As System.Web.UI.IParserAccessor = CType(ctrl, System.Web.UI.IParserAccessor)
-            parser.AddParsedSubObject(maskedLiteral)
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control398
-            Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 106289, 863, False})
-            Return ctrl
-        End Function
-
-        Public Sub __DataBinding__control398(ByVal sender As Object, ByVal e As System.EventArgs)
-            Dim Container As Telerik.Web.UI.GridItem
-            Dim target As System.Web.UI.WebControls.LinkButton = CType(sender, System.Web.UI.WebControls.LinkButton)
-            Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            CType(target, System.Web.UI.IAttributeAccessor).SetAttribute("hiddenValues", System.Convert.ToString(String.Format("{0}¿{1}¿{2}¿{3}¿{4}¿{5}¿{6}", Me.Eval("PasswordID"), HttpUtility.HtmlEncode(Me.Eval("Title").ToString()), "", MaskPassword(Me.Eval("GenericField7").ToString()), GetPasswordStrengthText2(Me.Eval("GenericField7").ToString()), HttpUtility.HtmlEncode(Me.Eval("UserName").ToString()), HttpUtility.HtmlEncode(Me.Eval("Description").ToString())), CultureInfo.CurrentCulture))
-            target.Visible = CBool(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "GenericField7").ToString()) = "", "false", "true"))
-        End Sub
-
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control400() As System.Web.UI.DataBoundLiteralControl
-            Dim ctrl As System.Web.UI.DataBoundLiteralControl = New System.Web.UI.DataBoundLiteralControl(4, 3)
-            ctrl.TemplateControl = Me
-            ctrl.SetStaticString(0, vbCrLf & "                                            <div id=""d_clip_container"" style=""display: ")
-            ctrl.SetStaticString(1, ";"">" & vbCrLf & "                                                <div class=""multiple"" id='")
-            ctrl.SetStaticString(2, "' clipValue="""" commandargument=""")
-            ctrl.SetStaticString(3, """ title=""Copy password to clipboard""></div>" & vbCrLf & "                                            </div>" & vbCrLf & "                                        ")
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control400
-            Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 107152, 650, False})
-            Return ctrl
-        End Function
-
-        Public Sub __DataBind__control400(ByVal sender As Object, ByVal e As System.EventArgs)
-            Dim Container As Telerik.Web.UI.GridItem
-            Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
-            Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
-            target.SetDataBoundString(0, System.Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "GenericField7").ToString()) = "", "none", "block"), CultureInfo.CurrentCulture))
-            target.SetDataBoundString(1, System.Convert.ToString(Passwordstate.Crypto.XOREncryption("9119", Me.Eval("GenericField7").ToString()), CultureInfo.CurrentCulture))
-            target.SetDataBoundString(2, System.Convert.ToString(String.Format("{0}¿{1}¿{2}¿{3}¿{4}", "GenericField7Password", HttpUtility.HtmlEncode(Me.Eval("Title").ToString()), HttpUtility.HtmlEncode(Me.Eval("Description").ToString()), Me.Eval("PasswordID"), HttpUtility.HtmlEncode(Me.Eval("UserName").ToString())), CultureInfo.CurrentCulture))
-        End Sub
-
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Sub __BuildControl__control396(ByVal __ctrl As System.Web.UI.Control)
-            Dim startLiteral As System.Web.UI.LiteralControl = Me.__BuildControl__control397()
-            Dim maskedButton As System.Web.UI.WebControls.LinkButton
-            Dim clipLiteral As System.Web.UI.DataBoundLiteralControl
-            Dim parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
-            parser.AddParsedSubObject(startLiteral)
-            maskedButton = Me.__BuildControl__control398()
-            parser.AddParsedSubObject(maskedButton)
-            clipLiteral = Me.__BuildControl__control400()
-            parser.AddParsedSubObject(clipLiteral)
-        End Sub
-
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control395() As Telerik.Web.UI.GridTemplateColumn
-            Dim ctrl As Telerik.Web.UI.GridTemplateColumn = New Telerik.Web.UI.GridTemplateColumn()
-            ctrl.ItemTemplate = New System.Web.UI.CompiledBindableTemplateBuilder(New System.Web.UI.BuildTemplateMethod(AddressOf Me.__BuildControl__control396), Nothing)
-            ctrl.DataField = "GenericField7"
-            ctrl.UniqueName = "GenericField7Password"
-            ctrl.SortExpression = "GenericField7"
-            ctrl.HeaderText = "Field 7"
-            ctrl.DataType = GetType(String)
-            ctrl.AutoPostBackOnFilter = True
-            ctrl.CurrentFilterFunction = Telerik.Web.UI.GridKnownFunction.Contains
-            Return ctrl
-        End Function
-
-        <System.Diagnostics.DebuggerNonUserCode()>
-        Private Function __BuildControl__control403() As System.Web.UI.DataBoundLiteralControl
-            Dim ctrl As System.Web.UI.DataBoundLiteralControl = New System.Web.UI.DataBoundLiteralControl(3, 2)
-            ctrl.TemplateControl = Me
-            ctrl.SetStaticString(0, vbCrLf & "                                         <a href=""javascript: MM_openBrWindow('")
-            ctrl.SetStaticString(1, "');"" onmouseover=""status=''; return true;"" style=""display: ")
-            ctrl.SetStaticString(2, ";"">" & vbCrLf & "                                                ")
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control403
-            Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 108411, 289, False})
-            Return ctrl
+        Private Function __BuildControlRadCodeBlock1() As Global.Telerik.Web.UI.RadCodeBlock
+            Dim __ctrl As Global.Telerik.Web.UI.RadCodeBlock = New Global.Telerik.Web.UI.RadCodeBlock()
+            Me.RadCodeBlock1 = __ctrl
+            __ctrl.ID = "RadCodeBlock1"
+            __ctrl.SetRenderMethodDelegate(New RenderMethod(AddressOf Me.__RenderRadCodeBlock1))
+            Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 2574, 28136, False})
+            Return __ctrl
         End Function
     End Class
 End Namespace
