@@ -4,8 +4,6 @@ Option Explicit On
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Sub __BuildControl__control165(ByVal __ctrl As Global.Telerik.Web.UI.RadComboBoxItemCollection)
         __ctrl.Add(Me.__BuildControl__control166())

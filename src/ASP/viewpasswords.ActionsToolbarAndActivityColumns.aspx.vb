@@ -6,8 +6,6 @@ Imports Telerik.Web.UI
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
 
 
 
@@ -471,7 +469,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         ' SetDataBoundString.
         Dim literal As New DataBoundLiteralControl(1, 1)
         literal.TemplateControl = Me
-        AddHandler literal.DataBinding, AddressOf __DataBind__control636
+        AddHandler literal.DataBinding, AddressOf __DataBinding__control636
         Dim traceData(4) As Object
         traceData(0) = literal
         traceData(1) = Nothing
@@ -483,7 +481,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Return result
     End Function
 
-    Public Sub __DataBind__control636(sender As Object, e As EventArgs)
+    Public Sub __DataBinding__control636(sender As Object, e As EventArgs)
         Dim container As GridItem
         ' The sender is always the literal this handler was attached to, so the cast holds for
         ' every row.
@@ -536,7 +534,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Dim result As DataBoundLiteralControl
         Dim literal As New DataBoundLiteralControl(1, 1)
         literal.TemplateControl = Me
-        AddHandler literal.DataBinding, AddressOf __DataBind__control640
+        AddHandler literal.DataBinding, AddressOf __DataBinding__control640
         Dim traceData(4) As Object
         traceData(0) = literal
         traceData(1) = Nothing
@@ -548,7 +546,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Return result
     End Function
 
-    Public Sub __DataBind__control640(sender As Object, e As EventArgs)
+    Public Sub __DataBinding__control640(sender As Object, e As EventArgs)
         Dim container As GridItem
         Dim target As DataBoundLiteralControl = DirectCast(sender, DataBoundLiteralControl)
         container = DirectCast(target.BindingContainer, GridItem)
@@ -593,7 +591,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Dim result As DataBoundLiteralControl
         Dim literal As New DataBoundLiteralControl(1, 1)
         literal.TemplateControl = Me
-        AddHandler literal.DataBinding, AddressOf __DataBind__control644
+        AddHandler literal.DataBinding, AddressOf __DataBinding__control644
         Dim traceData(4) As Object
         traceData(0) = literal
         traceData(1) = Nothing
@@ -605,7 +603,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Return result
     End Function
 
-    Public Sub __DataBind__control644(sender As Object, e As EventArgs)
+    Public Sub __DataBinding__control644(sender As Object, e As EventArgs)
         Dim container As GridItem
         Dim target As DataBoundLiteralControl = DirectCast(sender, DataBoundLiteralControl)
         container = DirectCast(target.BindingContainer, GridItem)
@@ -649,7 +647,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Dim result As DataBoundLiteralControl
         Dim literal As New DataBoundLiteralControl(1, 1)
         literal.TemplateControl = Me
-        AddHandler literal.DataBinding, AddressOf __DataBind__control648
+        AddHandler literal.DataBinding, AddressOf __DataBinding__control648
         Dim traceData(4) As Object
         traceData(0) = literal
         traceData(1) = Nothing
@@ -661,7 +659,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Return result
     End Function
 
-    Public Sub __DataBind__control648(sender As Object, e As EventArgs)
+    Public Sub __DataBinding__control648(sender As Object, e As EventArgs)
         Dim container As GridItem
         Dim target As DataBoundLiteralControl = DirectCast(sender, DataBoundLiteralControl)
         container = DirectCast(target.BindingContainer, GridItem)
@@ -704,7 +702,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Dim result As DataBoundLiteralControl
         Dim literal As New DataBoundLiteralControl(1, 1)
         literal.TemplateControl = Me
-        AddHandler literal.DataBinding, AddressOf __DataBind__control652
+        AddHandler literal.DataBinding, AddressOf __DataBinding__control652
         Dim traceData(4) As Object
         traceData(0) = literal
         traceData(1) = Nothing
@@ -716,7 +714,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Return result
     End Function
 
-    Public Sub __DataBind__control652(sender As Object, e As EventArgs)
+    Public Sub __DataBinding__control652(sender As Object, e As EventArgs)
         Dim container As GridItem
         Dim target As DataBoundLiteralControl = DirectCast(sender, DataBoundLiteralControl)
         container = DirectCast(target.BindingContainer, GridItem)

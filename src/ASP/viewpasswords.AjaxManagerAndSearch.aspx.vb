@@ -6,8 +6,6 @@ Imports Telerik.Web.UI
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
 
 
 

@@ -1,7 +1,5 @@
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>
     Private Sub __BuildControl__control14(__ctrl As Telerik.Web.UI.AjaxClientEvents)
 

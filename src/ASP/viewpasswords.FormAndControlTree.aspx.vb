@@ -6,8 +6,6 @@ Imports Telerik.Web.UI
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     ''' <summary>
     ''' Whitespace between the OneTimeAccess-area markup and the hidden buttons. Line breaks and
     ''' indentation are kept as literal text so the rendered HTML matches the markup layout.

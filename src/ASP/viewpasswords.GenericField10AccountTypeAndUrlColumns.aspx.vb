@@ -4,8 +4,6 @@ Imports System.Web.UI
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     '''<summary>
     '''__BuildControl__control461 control.
     '''</summary>
@@ -50,18 +48,18 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl.SetStaticString(0, Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            <a href=""javascript: MM_openBrWindow('")
         __ctrl.SetStaticString(1, "');"" class=""GridHyperlink"" onmouseover=""status=''; return true;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                ")
         __ctrl.SetStaticString(2, "</a>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        ")
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control470
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control470
         Me.__PageInspector_SetTraceData(__ctrl, Nothing, 126708, 475, False)
         Return __ctrl
     End Function
 
     '''<summary>
-    '''__DataBind__control470 control.
+    '''__DataBinding__control470 control.
     '''</summary>
     '''<remarks>
     '''Auto-generated method.
     '''</remarks>
-    Public Sub __DataBind__control470(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control470(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim __ctrl As System.Web.UI.DataBoundLiteralControl
 
@@ -199,18 +197,18 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl = New System.Web.UI.DataBoundLiteralControl(2, 1)
         __ctrl.TemplateControl = Me
         __ctrl.SetStaticString(1, " " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control475
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control475
         Me.__PageInspector_SetTraceData(__ctrl, Nothing, 128950, 264, False)
         Return __ctrl
     End Function
 
     '''<summary>
-    '''__DataBind__control475 control.
+    '''__DataBinding__control475 control.
     '''</summary>
     '''<remarks>
     '''Auto-generated method.
     '''</remarks>
-    Public Sub __DataBind__control475(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control475(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim __ctrl As System.Web.UI.DataBoundLiteralControl
 
@@ -319,18 +317,18 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl.SetStaticString(1, "', '")
         __ctrl.SetStaticString(2, "');"" onmouseover=""status=''; return true;"" style=""display: ")
         __ctrl.SetStaticString(3, ";"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                ")
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control478
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control478
         Me.__PageInspector_SetTraceData(__ctrl, Nothing, 129756, 296, False)
         Return __ctrl
     End Function
 
     '''<summary>
-    '''__DataBind__control478 control.
+    '''__DataBinding__control478 control.
     '''</summary>
     '''<remarks>
     '''Auto-generated method.
     '''</remarks>
-    Public Sub __DataBind__control478(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control478(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim __ctrl As System.Web.UI.DataBoundLiteralControl
 
@@ -540,18 +538,18 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl.SetStaticString(1, "', '")
         __ctrl.SetStaticString(2, "');"" class=""GridHyperlink"" onmouseover=""status=''; return true;"" style=""word-break:break-all;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                ")
         __ctrl.SetStaticString(3, "</a>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        ")
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control485
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control485
         Me.__PageInspector_SetTraceData(__ctrl, Nothing, 131142, 512, False)
         Return __ctrl
     End Function
 
     '''<summary>
-    '''__DataBind__control485 control.
+    '''__DataBinding__control485 control.
     '''</summary>
     '''<remarks>
     '''Auto-generated method.
     '''</remarks>
-    Public Sub __DataBind__control485(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control485(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim __ctrl As System.Web.UI.DataBoundLiteralControl
 

@@ -7,8 +7,6 @@ Imports Telerik.Web.UI
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     '''<summary>
     '''__BuildControl__control272 builder method.
     '''</summary>
@@ -67,7 +65,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
 
         __ctrl = __ctrl1
 
-        AddHandler __ctrl1.DataBinding, AddressOf __DataBind__control279
+        AddHandler __ctrl1.DataBinding, AddressOf __DataBinding__control279
 
         Me.__PageInspector_SetTraceData(New Object() {__ctrl1, Nothing, 73144, 51, false})
 
@@ -76,9 +74,9 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     End Function
 
     '''<summary>
-    '''__DataBind__control279 method.
+    '''__DataBinding__control279 method.
     '''</summary>
-    Public Sub __DataBind__control279(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control279(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim __ctrl As System.Web.UI.DataBoundLiteralControl
 
@@ -170,7 +168,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl1.SetStaticString(2, "' clipValue="""" commandargument=""")
         __ctrl1.SetStaticString(3, """ title=""Copy password to clipboard""></div>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            </div>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        ")
 
-        AddHandler __ctrl1.DataBinding, AddressOf __DataBind__control280
+        AddHandler __ctrl1.DataBinding, AddressOf __DataBinding__control280
 
         Me.__PageInspector_SetTraceData(New Object() {__ctrl1, Nothing, 73212, 650, false})
 
@@ -179,9 +177,9 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     End Function
 
     '''<summary>
-    '''__DataBind__control280 method.
+    '''__DataBinding__control280 method.
     '''</summary>
-    Public Sub __DataBind__control280(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control280(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim __ctrl As System.Web.UI.DataBoundLiteralControl
 
@@ -267,7 +265,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl1.SetStaticString(1, "');"" onmouseover=""status=''; return true;"" style=""display: ")
         __ctrl1.SetStaticString(2, ";"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                ")
 
-        AddHandler __ctrl1.DataBinding, AddressOf __DataBind__control283
+        AddHandler __ctrl1.DataBinding, AddressOf __DataBinding__control283
 
         Me.__PageInspector_SetTraceData(New Object() {__ctrl1, Nothing, 74510, 289, false})
 
@@ -276,9 +274,9 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     End Function
 
     '''<summary>
-    '''__DataBind__control283 method.
+    '''__DataBinding__control283 method.
     '''</summary>
-    Public Sub __DataBind__control283(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control283(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim __ctrl As System.Web.UI.DataBoundLiteralControl
 
@@ -508,7 +506,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl1.SetStaticString(1, "');"" class=""GridHyperlink"" onmouseover=""status=''; return true;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                ")
         __ctrl1.SetStaticString(2, "</a>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        ")
 
-        AddHandler __ctrl1.DataBinding, AddressOf __DataBind__control290
+        AddHandler __ctrl1.DataBinding, AddressOf __DataBinding__control290
 
         Me.__PageInspector_SetTraceData(New Object() {__ctrl1, Nothing, 75888, 495, false})
 
@@ -517,9 +515,9 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     End Function
 
     '''<summary>
-    '''__DataBind__control290 method.
+    '''__DataBinding__control290 method.
     '''</summary>
-    Public Sub __DataBind__control290(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control290(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim __ctrl As System.Web.UI.DataBoundLiteralControl
 
@@ -622,7 +620,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl1.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
         __ctrl1.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        ")
 
-        AddHandler __ctrl1.DataBinding, AddressOf __DataBind__control294
+        AddHandler __ctrl1.DataBinding, AddressOf __DataBinding__control294
 
         Me.__PageInspector_SetTraceData(New Object() {__ctrl1, Nothing, 77410, 219, false})
 
@@ -631,9 +629,9 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     End Function
 
     '''<summary>
-    '''__DataBind__control294 method.
+    '''__DataBinding__control294 method.
     '''</summary>
-    Public Sub __DataBind__control294(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control294(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim __ctrl As System.Web.UI.DataBoundLiteralControl
 
@@ -720,7 +718,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
 
         __ctrl = __ctrl1
 
-        AddHandler __ctrl1.DataBinding, AddressOf __DataBind__control299
+        AddHandler __ctrl1.DataBinding, AddressOf __DataBinding__control299
 
         Me.__PageInspector_SetTraceData(New Object() {__ctrl1, Nothing, 78917, 51, false})
 

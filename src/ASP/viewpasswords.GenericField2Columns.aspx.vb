@@ -8,9 +8,7 @@ Imports System.Web.UI.WebControls
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
-    Public Sub __DataBind__control299(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control299(ByVal sender As Object, ByVal e As EventArgs)
         Dim container As Telerik.Web.UI.GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
@@ -51,12 +49,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         literal.SetStaticString(1, ";"">" & vbCrLf & "                                                <div class=""multiple"" id='")
         literal.SetStaticString(2, "' clipValue="""" commandargument=""")
         literal.SetStaticString(3, """ title=""Copy password to clipboard""></div>" & vbCrLf & "                                            </div>" & vbCrLf & "                                        ")
-        AddHandler literal.DataBinding, AddressOf __DataBind__control300
+        AddHandler literal.DataBinding, AddressOf __DataBinding__control300
         Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 78985, 650, False})
         Return literal
     End Function
 
-    Public Sub __DataBind__control300(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control300(ByVal sender As Object, ByVal e As EventArgs)
         Dim container As Telerik.Web.UI.GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
@@ -99,12 +97,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         literal.SetStaticString(0, vbCrLf & "                                         <a href=""javascript: MM_openBrWindow('")
         literal.SetStaticString(1, "');"" onmouseover=""status=''; return true;"" style=""display: ")
         literal.SetStaticString(2, ";"">" & vbCrLf & "                                                ")
-        AddHandler literal.DataBinding, AddressOf __DataBind__control303
+        AddHandler literal.DataBinding, AddressOf __DataBinding__control303
         Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 80280, 289, False})
         Return literal
     End Function
 
-    Public Sub __DataBind__control303(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control303(ByVal sender As Object, ByVal e As EventArgs)
         Dim container As Telerik.Web.UI.GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
@@ -213,12 +211,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         literal.SetStaticString(0, vbCrLf & "                                            <a href=""javascript: MM_openBrWindow('")
         literal.SetStaticString(1, "');"" class=""GridHyperlink"" onmouseover=""status=''; return true;"">" & vbCrLf & "                                                ")
         literal.SetStaticString(2, "</a>" & vbCrLf & "                                        ")
-        AddHandler literal.DataBinding, AddressOf __DataBind__control310
+        AddHandler literal.DataBinding, AddressOf __DataBinding__control310
         Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 81730, 471, False})
         Return literal
     End Function
 
-    Public Sub __DataBind__control310(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control310(ByVal sender As Object, ByVal e As EventArgs)
         Dim container As Telerik.Web.UI.GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
@@ -270,12 +268,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         literal.TemplateControl = Me
         literal.SetStaticString(0, vbCrLf & "                                            ")
         literal.SetStaticString(1, vbCrLf & "                                        ")
-        AddHandler literal.DataBinding, AddressOf __DataBind__control314
+        AddHandler literal.DataBinding, AddressOf __DataBinding__control314
         Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 83123, 219, False})
         Return literal
     End Function
 
-    Public Sub __DataBind__control314(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control314(ByVal sender As Object, ByVal e As EventArgs)
         Dim container As Telerik.Web.UI.GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
@@ -314,12 +312,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control319() As DataBoundLiteralControl
         Dim literal As DataBoundLiteralControl = New DataBoundLiteralControl(1, 1)
-        AddHandler literal.DataBinding, AddressOf __DataBind__control319
+        AddHandler literal.DataBinding, AddressOf __DataBinding__control319
         Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 84629, 51, False})
         Return literal
     End Function
 
-    Public Sub __DataBind__control319(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control319(ByVal sender As Object, ByVal e As EventArgs)
         Dim container As Telerik.Web.UI.GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)

@@ -6,8 +6,6 @@ Imports Telerik.Web.UI
 
 Namespace ASP
     Partial Public Class passwords_shared_viewpasswords_aspx
-        Inherits Global.passwords_Shared_viewpasswords
-
         Public Sub __DataBinding__control318(sender As Object, e As EventArgs)
             Dim container As GridItem
             Dim button As LinkButton = CType(sender, LinkButton)
@@ -24,12 +22,12 @@ Namespace ASP
             literal.SetStaticString(1, ";"">" & vbCrLf & "                                                <div class=""multiple"" id='")
             literal.SetStaticString(2, "' clipValue="""" commandargument=""")
             literal.SetStaticString(3, """ title=""Copy password to clipboard""></div>" & vbCrLf & "                                            </div>" & vbCrLf & "                                        ")
-            AddHandler literal.DataBinding, AddressOf Me.__DataBind__control320
+            AddHandler literal.DataBinding, AddressOf Me.__DataBinding__control320
             Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 84697, 650, False})
             Return literal
         End Function
 
-        Public Sub __DataBind__control320(sender As Object, e As EventArgs)
+        Public Sub __DataBinding__control320(sender As Object, e As EventArgs)
             Dim container As GridItem
             Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             container = CType(literal.BindingContainer, GridItem)
@@ -72,12 +70,12 @@ Namespace ASP
             literal.SetStaticString(0, vbCrLf & "                                         <a href=""javascript: MM_openBrWindow('")
             literal.SetStaticString(1, "');"" onmouseover=""status=''; return true;"" style=""display: ")
             literal.SetStaticString(2, ";"">" & vbCrLf & "                                                ")
-            AddHandler literal.DataBinding, AddressOf Me.__DataBind__control323
+            AddHandler literal.DataBinding, AddressOf Me.__DataBinding__control323
             Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 85956, 289, False})
             Return literal
         End Function
 
-        Public Sub __DataBind__control323(sender As Object, e As EventArgs)
+        Public Sub __DataBinding__control323(sender As Object, e As EventArgs)
             Dim container As GridItem
             Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             container = CType(literal.BindingContainer, GridItem)
@@ -185,12 +183,12 @@ Namespace ASP
             literal.SetStaticString(0, vbCrLf & "                                            <a href=""javascript: MM_openBrWindow('")
             literal.SetStaticString(1, "');"" class=""GridHyperlink"" onmouseover=""status=''; return true;"">" & vbCrLf & "                                                ")
             literal.SetStaticString(2, "</a>" & vbCrLf & "                                        ")
-            AddHandler literal.DataBinding, AddressOf Me.__DataBind__control330
+            AddHandler literal.DataBinding, AddressOf Me.__DataBinding__control330
             Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 87334, 471, False})
             Return literal
         End Function
 
-        Public Sub __DataBind__control330(sender As Object, e As EventArgs)
+        Public Sub __DataBinding__control330(sender As Object, e As EventArgs)
             Dim container As GridItem
             Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             container = CType(literal.BindingContainer, GridItem)
@@ -242,12 +240,12 @@ Namespace ASP
             literal.TemplateControl = Me
             literal.SetStaticString(0, vbCrLf & "                                            ")
             literal.SetStaticString(1, vbCrLf & "                                        ")
-            AddHandler literal.DataBinding, AddressOf Me.__DataBind__control334
+            AddHandler literal.DataBinding, AddressOf Me.__DataBinding__control334
             Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 88727, 219, False})
             Return literal
         End Function
 
-        Public Sub __DataBind__control334(sender As Object, e As EventArgs)
+        Public Sub __DataBinding__control334(sender As Object, e As EventArgs)
             Dim container As GridItem
             Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             container = CType(literal.BindingContainer, GridItem)
@@ -286,12 +284,12 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control339() As DataBoundLiteralControl
             Dim literal As New DataBoundLiteralControl(1, 1)
-            AddHandler literal.DataBinding, AddressOf Me.__DataBind__control339
+            AddHandler literal.DataBinding, AddressOf Me.__DataBinding__control339
             Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 90234, 51, False})
             Return literal
         End Function
 
-        Public Sub __DataBind__control339(sender As Object, e As EventArgs)
+        Public Sub __DataBinding__control339(sender As Object, e As EventArgs)
             Dim container As GridItem
             Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             container = CType(literal.BindingContainer, GridItem)

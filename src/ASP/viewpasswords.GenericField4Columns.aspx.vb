@@ -4,8 +4,6 @@ Option Explicit On
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControl__control340() As System.Web.UI.DataBoundLiteralControl
         Dim ctrl As New System.Web.UI.DataBoundLiteralControl(4, 3)
@@ -14,12 +12,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         ctrl.SetStaticString(1, ";"">" & vbCrLf & "                                                <div class=""multiple"" id='")
         ctrl.SetStaticString(2, "' clipValue="""" commandargument=""")
         ctrl.SetStaticString(3, """ title=""Copy password to clipboard""></div>" & vbCrLf & "                                            </div>" & vbCrLf & "                                        ")
-        AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control340
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control340
         Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 90302, 650, False})
         Return ctrl
     End Function
 
-    Public Sub __DataBind__control340(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control340(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim Container As Global.Telerik.Web.UI.GridItem
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
         Container = CType(target.BindingContainer, Global.Telerik.Web.UI.GridItem)
@@ -62,12 +60,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         ctrl.SetStaticString(0, vbCrLf & "                                         <a href=""javascript: MM_openBrWindow('")
         ctrl.SetStaticString(1, "');"" onmouseover=""status=''; return true;"" style=""display: ")
         ctrl.SetStaticString(2, ";"">" & vbCrLf & "                                                ")
-        AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control343
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control343
         Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 91561, 289, False})
         Return ctrl
     End Function
 
-    Public Sub __DataBind__control343(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control343(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim Container As Global.Telerik.Web.UI.GridItem
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
         Container = CType(target.BindingContainer, Global.Telerik.Web.UI.GridItem)
@@ -176,12 +174,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         ctrl.SetStaticString(0, vbCrLf & "                                            <a href=""javascript: MM_openBrWindow('")
         ctrl.SetStaticString(1, "');"" class=""GridHyperlink"" onmouseover=""status=''; return true;"">" & vbCrLf & "                                                ")
         ctrl.SetStaticString(2, "</a>" & vbCrLf & "                                        ")
-        AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control350
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control350
         Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 92939, 471, False})
         Return ctrl
     End Function
 
-    Public Sub __DataBind__control350(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control350(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim Container As Global.Telerik.Web.UI.GridItem
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
         Container = CType(target.BindingContainer, Global.Telerik.Web.UI.GridItem)
@@ -233,12 +231,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         ctrl.TemplateControl = Me
         ctrl.SetStaticString(0, vbCrLf & "                                            ")
         ctrl.SetStaticString(1, vbCrLf & "                                        ")
-        AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control354
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control354
         Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 94332, 219, False})
         Return ctrl
     End Function
 
-    Public Sub __DataBind__control354(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control354(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim Container As Global.Telerik.Web.UI.GridItem
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
         Container = CType(target.BindingContainer, Global.Telerik.Web.UI.GridItem)
@@ -277,12 +275,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControl__control359() As System.Web.UI.DataBoundLiteralControl
         Dim ctrl As New System.Web.UI.DataBoundLiteralControl(1, 1)
-        AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control359
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control359
         Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 95839, 51, False})
         Return ctrl
     End Function
 
-    Public Sub __DataBind__control359(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control359(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim Container As Global.Telerik.Web.UI.GridItem
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
         Container = CType(target.BindingContainer, Global.Telerik.Web.UI.GridItem)
@@ -323,7 +321,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         ctrl.SetStaticString(1, ";"">" & vbCrLf & "                                                <div class=""multiple"" id='")
         ctrl.SetStaticString(2, "' clipValue="""" commandargument=""")
         ctrl.SetStaticString(3, """ title=""Copy password to clipboard""></div>" & vbCrLf & "                                            </div>" & vbCrLf & "                                        ")
-        AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control360
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control360
         Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 95907, 650, False})
         Return ctrl
     End Function

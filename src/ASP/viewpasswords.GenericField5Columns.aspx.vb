@@ -11,9 +11,7 @@ Imports Telerik.Web.UI
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
-    Public Sub __DataBind__control360(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control360(ByVal sender As Object, ByVal e As EventArgs)
         Dim container As GridItem
         Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         container = CType(literal.BindingContainer, GridItem)
@@ -56,12 +54,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         literal.SetStaticString(0, vbCrLf & "                                         <a href=""javascript: MM_openBrWindow('")
         literal.SetStaticString(1, "');"" onmouseover=""status=''; return true;"" style=""display: ")
         literal.SetStaticString(2, ";"">" & vbCrLf & "                                                ")
-        AddHandler literal.DataBinding, AddressOf Me.__DataBind__control363
+        AddHandler literal.DataBinding, AddressOf Me.__DataBinding__control363
         Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 97166, 289, False})
         Return literal
     End Function
 
-    Public Sub __DataBind__control363(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control363(ByVal sender As Object, ByVal e As EventArgs)
         Dim container As GridItem
         Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         container = CType(literal.BindingContainer, GridItem)
@@ -174,12 +172,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         literal.SetStaticString(0, vbCrLf & "                                            <a href=""javascript: MM_openBrWindow('")
         literal.SetStaticString(1, "');"" class=""GridHyperlink"" onmouseover=""status=''; return true;"">" & vbCrLf & "                                                ")
         literal.SetStaticString(2, "</a>" & vbCrLf & "                                        ")
-        AddHandler literal.DataBinding, AddressOf Me.__DataBind__control370
+        AddHandler literal.DataBinding, AddressOf Me.__DataBinding__control370
         Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 98544, 471, False})
         Return literal
     End Function
 
-    Public Sub __DataBind__control370(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control370(ByVal sender As Object, ByVal e As EventArgs)
         Dim container As GridItem
         Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         container = CType(literal.BindingContainer, GridItem)
@@ -231,12 +229,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         literal.TemplateControl = Me
         literal.SetStaticString(0, vbCrLf & "                                            ")
         literal.SetStaticString(1, vbCrLf & "                                        ")
-        AddHandler literal.DataBinding, AddressOf Me.__DataBind__control374
+        AddHandler literal.DataBinding, AddressOf Me.__DataBinding__control374
         Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 99937, 219, False})
         Return literal
     End Function
 
-    Public Sub __DataBind__control374(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control374(ByVal sender As Object, ByVal e As EventArgs)
         Dim container As GridItem
         Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         container = CType(literal.BindingContainer, GridItem)
@@ -275,12 +273,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control379() As DataBoundLiteralControl
         Dim literal As DataBoundLiteralControl = New DataBoundLiteralControl(1, 1)
-        AddHandler literal.DataBinding, AddressOf Me.__DataBind__control379
+        AddHandler literal.DataBinding, AddressOf Me.__DataBinding__control379
         Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 101444, 51, False})
         Return literal
     End Function
 
-    Public Sub __DataBind__control379(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control379(ByVal sender As Object, ByVal e As EventArgs)
         Dim container As GridItem
         Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         container = CType(literal.BindingContainer, GridItem)
@@ -321,12 +319,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         literal.SetStaticString(1, ";"">" & vbCrLf & "                                                <div class=""multiple"" id='")
         literal.SetStaticString(2, "' clipValue="""" commandargument=""")
         literal.SetStaticString(3, """ title=""Copy password to clipboard""></div>" & vbCrLf & "                                            </div>" & vbCrLf & "                                        ")
-        AddHandler literal.DataBinding, AddressOf Me.__DataBind__control380
+        AddHandler literal.DataBinding, AddressOf Me.__DataBinding__control380
         Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 101512, 650, False})
         Return literal
     End Function
 
-    Public Sub __DataBind__control380(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control380(ByVal sender As Object, ByVal e As EventArgs)
         Dim container As GridItem
         Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         container = CType(literal.BindingContainer, GridItem)

@@ -6,8 +6,6 @@ Imports Telerik.Web.UI
 
 Namespace ASP
     Partial Public Class passwords_shared_viewpasswords_aspx
-        Inherits Global.passwords_Shared_viewpasswords
-
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control375() As Telerik.Web.UI.GridTemplateColumn
             Dim ctrl As Telerik.Web.UI.GridTemplateColumn = New Telerik.Web.UI.GridTemplateColumn()
@@ -29,12 +27,12 @@ Namespace ASP
             ctrl.SetStaticString(0, vbCrLf & "                                         <a href=""javascript: MM_openBrWindow('")
             ctrl.SetStaticString(1, "');"" onmouseover=""status=''; return true;"" style=""display: ")
             ctrl.SetStaticString(2, ";"">" & vbCrLf & "                                                ")
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control383
+            AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control383
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 102771, 289, False})
             Return ctrl
         End Function
 
-        Public Sub __DataBind__control383(ByVal sender As Object, ByVal e As System.EventArgs)
+        Public Sub __DataBinding__control383(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim Container As Telerik.Web.UI.GridItem
             Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
             Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
@@ -147,12 +145,12 @@ Namespace ASP
             ctrl.SetStaticString(0, vbCrLf & "                                            <a href=""javascript: MM_openBrWindow('")
             ctrl.SetStaticString(1, "');"" class=""GridHyperlink"" onmouseover=""status=''; return true;"">" & vbCrLf & "                                                ")
             ctrl.SetStaticString(2, "</a>" & vbCrLf & "                                        ")
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control390
+            AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control390
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 104149, 471, False})
             Return ctrl
         End Function
 
-        Public Sub __DataBind__control390(ByVal sender As Object, ByVal e As System.EventArgs)
+        Public Sub __DataBinding__control390(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim Container As Telerik.Web.UI.GridItem
             Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
             Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
@@ -204,12 +202,12 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.SetStaticString(0, vbCrLf & "                                            ")
             ctrl.SetStaticString(1, vbCrLf & "                                        ")
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control394
+            AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control394
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 105577, 219, False})
             Return ctrl
         End Function
 
-        Public Sub __DataBind__control394(ByVal sender As Object, ByVal e As System.EventArgs)
+        Public Sub __DataBinding__control394(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim Container As Telerik.Web.UI.GridItem
             Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
             Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
@@ -248,12 +246,12 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control399() As System.Web.UI.DataBoundLiteralControl
             Dim ctrl As System.Web.UI.DataBoundLiteralControl = New System.Web.UI.DataBoundLiteralControl(1, 1)
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control399
+            AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control399
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 107084, 51, False})
             Return ctrl
         End Function
 
-        Public Sub __DataBind__control399(ByVal sender As Object, ByVal e As System.EventArgs)
+        Public Sub __DataBinding__control399(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim Container As Telerik.Web.UI.GridItem
             Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
             Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
@@ -294,12 +292,12 @@ Namespace ASP
             ctrl.SetStaticString(1, ";"">" & vbCrLf & "                                                <div class=""multiple"" id='")
             ctrl.SetStaticString(2, "' clipValue="""" commandargument=""")
             ctrl.SetStaticString(3, """ title=""Copy password to clipboard""></div>" & vbCrLf & "                                            </div>" & vbCrLf & "                                        ")
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control400
+            AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control400
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 107152, 650, False})
             Return ctrl
         End Function
 
-        Public Sub __DataBind__control400(ByVal sender As Object, ByVal e As System.EventArgs)
+        Public Sub __DataBinding__control400(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim Container As Telerik.Web.UI.GridItem
             Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
             Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
@@ -342,7 +340,7 @@ Namespace ASP
             ctrl.SetStaticString(0, vbCrLf & "                                         <a href=""javascript: MM_openBrWindow('")
             ctrl.SetStaticString(1, "');"" onmouseover=""status=''; return true;"" style=""display: ")
             ctrl.SetStaticString(2, ";"">" & vbCrLf & "                                                ")
-            AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control403
+            AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control403
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 108411, 289, False})
             Return ctrl
         End Function

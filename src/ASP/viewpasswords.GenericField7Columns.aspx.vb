@@ -1,14 +1,12 @@
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     '''<summary>
     '''__BuildControl__control403 control.
     '''</summary>
     '''<remarks>
     '''Auto-generated method.
     '''</remarks>
-    Public Sub __DataBind__control403(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control403(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender,System.Web.UI.DataBoundLiteralControl)
         Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer,Telerik.Web.UI.GridItem)
         target.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField7")))
@@ -176,7 +174,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl.SetStaticString(0, vbCrLf & "                                            <a href=""javascript: MM_openBrWindow('")
         __ctrl.SetStaticString(1, "');"" class=""GridHyperlink"" onmouseover=""status=''; return true;"">" & vbCrLf & "                                                ")
         __ctrl.SetStaticString(2, "</a>" & vbCrLf & "                                        ")
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control410
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control410
         Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 109789, 471, False})
         Return __ctrl
     End Function
@@ -187,7 +185,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     '''<remarks>
     '''Auto-generated method.
     '''</remarks>
-    Public Sub __DataBind__control410(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control410(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender,System.Web.UI.DataBoundLiteralControl)
         Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer,Telerik.Web.UI.GridItem)
         target.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField7")))
@@ -266,7 +264,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl.TemplateControl = Me
         __ctrl.SetStaticString(0, vbCrLf & "                                            ")
         __ctrl.SetStaticString(1, vbCrLf & "                                        ")
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control414
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control414
         Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 111182, 219, False})
         Return __ctrl
     End Function
@@ -277,7 +275,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     '''<remarks>
     '''Auto-generated method.
     '''</remarks>
-    Public Sub __DataBind__control414(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control414(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender,System.Web.UI.DataBoundLiteralControl)
         Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer,Telerik.Web.UI.GridItem)
         target.SetDataBoundString(0, System.Convert.ToString(IIf(System.Web.HttpUtility.HtmlEncode(System.Web.UI.DataBinder.Eval(Container.DataItem,"GenericField8").ToString) = "", "&nbsp;", System.Web.HttpUtility.HtmlEncode(Me.Eval("GenericField8").ToString)), System.Globalization.CultureInfo.CurrentCulture))
@@ -344,7 +342,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     Private Function __BuildControl__control419() As System.Web.UI.DataBoundLiteralControl
         Dim __ctrl As System.Web.UI.DataBoundLiteralControl
         __ctrl = New System.Web.UI.DataBoundLiteralControl(1,1)
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control419
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control419
         Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 112689, 51, False})
         Return __ctrl
     End Function
@@ -355,7 +353,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     '''<remarks>
     '''Auto-generated method.
     '''</remarks>
-    Public Sub __DataBind__control419(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control419(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender,System.Web.UI.DataBoundLiteralControl)
         Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer,Telerik.Web.UI.GridItem)
         target.SetDataBoundString(0, System.Convert.ToString(MaskPassword(Me.Eval("GenericField8").ToString), System.Globalization.CultureInfo.CurrentCulture))
@@ -415,7 +413,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl.SetStaticString(1, ";"">" & vbCrLf & "                                                <div class=""multiple"" id='")
         __ctrl.SetStaticString(2, "' clipValue="""" commandargument=""")
         __ctrl.SetStaticString(3, """ title=""Copy password to clipboard""></div>" & vbCrLf & "                                            </div>" & vbCrLf & "                                        ")
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control420
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control420
         Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 112757, 650, False})
         Return __ctrl
     End Function
@@ -426,7 +424,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     '''<remarks>
     '''Auto-generated method.
     '''</remarks>
-    Public Sub __DataBind__control420(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control420(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender,System.Web.UI.DataBoundLiteralControl)
         Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer,Telerik.Web.UI.GridItem)
         target.SetDataBoundString(0, System.Convert.ToString(IIf(System.Web.HttpUtility.HtmlEncode(System.Web.UI.DataBinder.Eval(Container.DataItem,"GenericField8").ToString) = "", "none", "block"), System.Globalization.CultureInfo.CurrentCulture))
@@ -489,7 +487,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl.SetStaticString(0, vbCrLf & "                                         <a href=""javascript: MM_openBrWindow('")
         __ctrl.SetStaticString(1, "');"" onmouseover=""status=''; return true;"" style=""display: ")
         __ctrl.SetStaticString(2, ";"">" & vbCrLf & "                                                ")
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control423
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control423
         Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 114088, 289, False})
         Return __ctrl
     End Function
@@ -500,7 +498,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     '''<remarks>
     '''Auto-generated method.
     '''</remarks>
-    Public Sub __DataBind__control423(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control423(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender,System.Web.UI.DataBoundLiteralControl)
         Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer,Telerik.Web.UI.GridItem)
         target.SetDataBoundString(0, EncodeForScriptHref(Me.Eval("GenericField8")))

@@ -6,8 +6,6 @@ Imports Telerik.Web.UI
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-   Inherits Global.passwords_Shared_viewpasswords
-
    Public Sub __DataBinding__control424(ByVal sender As Object, ByVal e As System.EventArgs)
       Dim container As GridItem
       Dim target As System.Web.UI.WebControls.Image = CType(sender, System.Web.UI.WebControls.Image)
@@ -94,12 +92,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
       ctrl.SetStaticString(0, vbCrLf & "                                            <a href=""javascript: MM_openBrWindow('")
       ctrl.SetStaticString(1, "');"" class=""GridHyperlink"" onmouseover=""status=''; return true;"">" & vbCrLf & "                                                ")
       ctrl.SetStaticString(2, "</a>" & vbCrLf & "                                        ")
-      AddHandler ctrl.DataBinding, AddressOf __DataBind__control430
+      AddHandler ctrl.DataBinding, AddressOf __DataBinding__control430
       Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 115466, 471, False})
       Return ctrl
    End Function
 
-   Public Sub __DataBind__control430(ByVal sender As Object, ByVal e As System.EventArgs)
+   Public Sub __DataBinding__control430(ByVal sender As Object, ByVal e As System.EventArgs)
       Dim container As GridItem
       Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
       container = CType(target.BindingContainer, GridItem)
@@ -151,12 +149,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
       ctrl.TemplateControl = Me
       ctrl.SetStaticString(0, vbCrLf & "                                            ")
       ctrl.SetStaticString(1, vbCrLf & "                                        ")
-      AddHandler ctrl.DataBinding, AddressOf __DataBind__control434
+      AddHandler ctrl.DataBinding, AddressOf __DataBinding__control434
       Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 116859, 219, False})
       Return ctrl
    End Function
 
-   Public Sub __DataBind__control434(ByVal sender As Object, ByVal e As System.EventArgs)
+   Public Sub __DataBinding__control434(ByVal sender As Object, ByVal e As System.EventArgs)
       Dim container As GridItem
       Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
       container = CType(target.BindingContainer, GridItem)
@@ -195,12 +193,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
    <System.Diagnostics.DebuggerNonUserCode()> _
    Private Function __BuildControl__control439() As DataBoundLiteralControl
       Dim ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(1, 1)
-      AddHandler ctrl.DataBinding, AddressOf __DataBind__control439
+      AddHandler ctrl.DataBinding, AddressOf __DataBinding__control439
       Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 118366, 51, False})
       Return ctrl
    End Function
 
-   Public Sub __DataBind__control439(ByVal sender As Object, ByVal e As System.EventArgs)
+   Public Sub __DataBinding__control439(ByVal sender As Object, ByVal e As System.EventArgs)
       Dim container As GridItem
       Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
       container = CType(target.BindingContainer, GridItem)
@@ -241,12 +239,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
       ctrl.SetStaticString(1, ";"">" & vbCrLf & "                                                <div class=""multiple"" id='")
       ctrl.SetStaticString(2, "' clipValue="""" commandargument=""")
       ctrl.SetStaticString(3, """ title=""Copy password to clipboard""></div>" & vbCrLf & "                                            </div>" & vbCrLf & "                                        ")
-      AddHandler ctrl.DataBinding, AddressOf __DataBind__control440
+      AddHandler ctrl.DataBinding, AddressOf __DataBinding__control440
       Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 118434, 650, False})
       Return ctrl
    End Function
 
-   Public Sub __DataBind__control440(ByVal sender As Object, ByVal e As System.EventArgs)
+   Public Sub __DataBinding__control440(ByVal sender As Object, ByVal e As System.EventArgs)
       Dim container As GridItem
       Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
       container = CType(target.BindingContainer, GridItem)
@@ -289,12 +287,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
       ctrl.SetStaticString(0, vbCrLf & "                                         <a href=""javascript: MM_openBrWindow('")
       ctrl.SetStaticString(1, "');"" onmouseover=""status=''; return true;"" style=""display: ")
       ctrl.SetStaticString(2, ";"">" & vbCrLf & "                                                ")
-      AddHandler ctrl.DataBinding, AddressOf __DataBind__control443
+      AddHandler ctrl.DataBinding, AddressOf __DataBinding__control443
       Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 119693, 289, False})
       Return ctrl
    End Function
 
-   Public Sub __DataBind__control443(ByVal sender As Object, ByVal e As System.EventArgs)
+   Public Sub __DataBinding__control443(ByVal sender As Object, ByVal e As System.EventArgs)
       Dim container As GridItem
       Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
       container = CType(target.BindingContainer, GridItem)

@@ -6,8 +6,6 @@ Imports Telerik.Web.UI
 
 Namespace ASP
     Partial Public Class passwords_shared_viewpasswords_aspx
-        Inherits Global.passwords_Shared_viewpasswords
-
         Public Sub __DataBinding__control446(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim container As GridItem
             Dim target As System.Web.UI.WebControls.Image = DirectCast(sender, System.Web.UI.WebControls.Image)
@@ -65,12 +63,12 @@ Namespace ASP
             literal.SetStaticString(0, vbCrLf & "                                            <a href=""javascript: MM_openBrWindow('")
             literal.SetStaticString(1, "');"" class=""GridHyperlink"" onmouseover=""status=''; return true;"">" & vbCrLf & "                                                ")
             literal.SetStaticString(2, "</a>" & vbCrLf & "                                        ")
-            AddHandler literal.DataBinding, AddressOf __DataBind__control450
+            AddHandler literal.DataBinding, AddressOf __DataBinding__control450
             Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 121071, 471, False})
             Return literal
         End Function
 
-        Public Sub __DataBind__control450(ByVal sender As Object, ByVal e As System.EventArgs)
+        Public Sub __DataBinding__control450(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim container As GridItem
             Dim target As DataBoundLiteralControl = DirectCast(sender, DataBoundLiteralControl)
             container = DirectCast(target.BindingContainer, GridItem)
@@ -122,12 +120,12 @@ Namespace ASP
             literal.TemplateControl = Me
             literal.SetStaticString(0, vbCrLf & "                                            ")
             literal.SetStaticString(1, vbCrLf & "                                        ")
-            AddHandler literal.DataBinding, AddressOf __DataBind__control454
+            AddHandler literal.DataBinding, AddressOf __DataBinding__control454
             Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 122468, 221, False})
             Return literal
         End Function
 
-        Public Sub __DataBind__control454(ByVal sender As Object, ByVal e As System.EventArgs)
+        Public Sub __DataBinding__control454(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim container As GridItem
             Dim target As DataBoundLiteralControl = DirectCast(sender, DataBoundLiteralControl)
             container = DirectCast(target.BindingContainer, GridItem)
@@ -166,12 +164,12 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control459() As DataBoundLiteralControl
             Dim literal As New DataBoundLiteralControl(1, 1)
-            AddHandler literal.DataBinding, AddressOf __DataBind__control459
+            AddHandler literal.DataBinding, AddressOf __DataBinding__control459
             Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 123985, 52, False})
             Return literal
         End Function
 
-        Public Sub __DataBind__control459(ByVal sender As Object, ByVal e As System.EventArgs)
+        Public Sub __DataBinding__control459(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim container As GridItem
             Dim target As DataBoundLiteralControl = DirectCast(sender, DataBoundLiteralControl)
             container = DirectCast(target.BindingContainer, GridItem)
@@ -212,12 +210,12 @@ Namespace ASP
             literal.SetStaticString(1, ";"">" & vbCrLf & "                                                <div class=""multiple"" id='")
             literal.SetStaticString(2, "' clipValue="""" commandargument=""")
             literal.SetStaticString(3, """ title=""Copy password to clipboard""></div>" & vbCrLf & "                                            </div>" & vbCrLf & "                                        ")
-            AddHandler literal.DataBinding, AddressOf __DataBind__control460
+            AddHandler literal.DataBinding, AddressOf __DataBinding__control460
             Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 124054, 653, False})
             Return literal
         End Function
 
-        Public Sub __DataBind__control460(ByVal sender As Object, ByVal e As System.EventArgs)
+        Public Sub __DataBinding__control460(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim container As GridItem
             Dim target As DataBoundLiteralControl = DirectCast(sender, DataBoundLiteralControl)
             container = DirectCast(target.BindingContainer, GridItem)
@@ -260,12 +258,12 @@ Namespace ASP
             literal.SetStaticString(0, vbCrLf & "                                         <a href=""javascript: MM_openBrWindow('")
             literal.SetStaticString(1, "');"" onmouseover=""status=''; return true;"" style=""display: ")
             literal.SetStaticString(2, ";"">" & vbCrLf & "                                                ")
-            AddHandler literal.DataBinding, AddressOf __DataBind__control463
+            AddHandler literal.DataBinding, AddressOf __DataBinding__control463
             Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 125320, 291, False})
             Return literal
         End Function
 
-        Public Sub __DataBind__control463(ByVal sender As Object, ByVal e As System.EventArgs)
+        Public Sub __DataBinding__control463(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim container As GridItem
             Dim target As DataBoundLiteralControl = DirectCast(sender, DataBoundLiteralControl)
             container = DirectCast(target.BindingContainer, GridItem)

@@ -1,7 +1,5 @@
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     ''' <summary>
     ''' The debugger steps over this method and the other builders marked with the same attribute.
     ''' This builds the italic prompt item that heads the grid layout menu.

@@ -1,7 +1,5 @@
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     <DebuggerNonUserCode()>
     Private Function __BuildControlPermissionsLabel() As System.Web.UI.WebControls.Label
         Dim ctrl As New System.Web.UI.WebControls.Label()

@@ -3,8 +3,6 @@ Imports Telerik.Web.UI
 Namespace ASP
 
     Partial Public Class passwords_shared_viewpasswords_aspx
-        Inherits Global.passwords_Shared_viewpasswords
-
         Private Sub __RenderRadCodeBlock1(ByVal __w As System.Web.UI.HtmlTextWriter, ByVal parameterContainer As System.Web.UI.Control)
             Me.__PageInspector_BeginRenderTracing(New Object() {__w, "/Passwordstate8/passwords/shared/viewpasswords.aspx", 2630, 63, True})
             __w.Write(vbCrLf & "<script type=""text/javascript"">" & vbCrLf & vbCrLf & "    var PasswordListID = '")

@@ -4,8 +4,6 @@ Option Explicit On
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control518() As Global.Telerik.Web.UI.GridTemplateColumn
         Dim __ctrl As Global.Telerik.Web.UI.GridTemplateColumn
@@ -69,12 +67,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     Private Function __BuildControl__control542() As Global.System.Web.UI.DataBoundLiteralControl
         Dim __ctrl As Global.System.Web.UI.DataBoundLiteralControl
         __ctrl = New Global.System.Web.UI.DataBoundLiteralControl(1, 1)
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control542
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control542
         Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 141290, 40, False})
         Return __ctrl
     End Function
 
-    Public Sub __DataBind__control542(ByVal sender As Object, ByVal e As Global.System.EventArgs)
+    Public Sub __DataBinding__control542(ByVal sender As Object, ByVal e As Global.System.EventArgs)
         Dim Container As Global.Telerik.Web.UI.GridItem
         Dim target As Global.System.Web.UI.DataBoundLiteralControl = CType(sender, Global.System.Web.UI.DataBoundLiteralControl)
         Container = CType(target.BindingContainer, Global.Telerik.Web.UI.GridItem)
@@ -159,12 +157,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     Private Function __BuildControl__control548() As Global.System.Web.UI.DataBoundLiteralControl
         Dim __ctrl As Global.System.Web.UI.DataBoundLiteralControl
         __ctrl = New Global.System.Web.UI.DataBoundLiteralControl(1, 1)
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control548
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control548
         Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 142092, 50, False})
         Return __ctrl
     End Function
 
-    Public Sub __DataBind__control548(ByVal sender As Object, ByVal e As Global.System.EventArgs)
+    Public Sub __DataBinding__control548(ByVal sender As Object, ByVal e As Global.System.EventArgs)
         Dim Container As Global.Telerik.Web.UI.GridItem
         Dim target As Global.System.Web.UI.DataBoundLiteralControl = CType(sender, Global.System.Web.UI.DataBoundLiteralControl)
         Container = CType(target.BindingContainer, Global.Telerik.Web.UI.GridItem)

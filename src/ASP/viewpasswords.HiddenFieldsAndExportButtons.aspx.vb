@@ -4,8 +4,6 @@ Option Explicit On
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
 
 
 

@@ -1,7 +1,5 @@
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControlScreenOptionsIcon() As Global.System.Web.UI.HtmlControls.HtmlImage
         Dim ctrl As Global.System.Web.UI.HtmlControls.HtmlImage

@@ -4,8 +4,6 @@ Imports System.Web.UI.WebControls
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
 
 
 

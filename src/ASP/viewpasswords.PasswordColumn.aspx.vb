@@ -3,8 +3,6 @@ Option Explicit On
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     '''<summary>
     '''__BuildControl__control489 control.
     '''</summary>
@@ -29,7 +27,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Dim ctrl As Global.System.Web.UI.DataBoundLiteralControl
 
         ctrl = New Global.System.Web.UI.DataBoundLiteralControl(1, 1)
-        AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control491
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control491
         Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 133071, 35, False})
         Return ctrl
 
@@ -38,7 +36,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     '''<summary>
     '''Generated DataBind Method.
     '''</summary>
-    Public Sub __DataBind__control491(ByVal sender As Object, ByVal e As Global.System.EventArgs)
+    Public Sub __DataBinding__control491(ByVal sender As Object, ByVal e As Global.System.EventArgs)
         Dim Container As Telerik.Web.UI.GridItem
         Dim target As Global.System.Web.UI.DataBoundLiteralControl
             target = CType(sender,Global.System.Web.UI.DataBoundLiteralControl)
@@ -108,7 +106,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         ctrl.SetStaticString(0, Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                <div class=""multiple"" id=""")
         ctrl.SetStaticString(1, """ clipValue="""" commandargument=""")
         ctrl.SetStaticString(2, """ title=""Copy password to clipboard"">")
-        AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control492
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control492
         Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 133123, 407, False})
         Return ctrl
 
@@ -117,7 +115,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     '''<summary>
     '''Generated DataBind Method.
     '''</summary>
-    Public Sub __DataBind__control492(ByVal sender As Object, ByVal e As Global.System.EventArgs)
+    Public Sub __DataBinding__control492(ByVal sender As Object, ByVal e As Global.System.EventArgs)
         Dim Container As Telerik.Web.UI.GridItem
         Dim target As Global.System.Web.UI.DataBoundLiteralControl
        
@@ -204,7 +202,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Dim ctrl As Global.System.Web.UI.DataBoundLiteralControl
 
         ctrl = New Global.System.Web.UI.DataBoundLiteralControl(1, 1)
-        AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control496
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control496
         Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 134596, 35, False})
         Return ctrl
 
@@ -213,7 +211,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     '''<summary>
     '''Generated DataBind Method.
     '''</summary>
-    Public Sub __DataBind__control496(ByVal sender As Object, ByVal e As Global.System.EventArgs)
+    Public Sub __DataBinding__control496(ByVal sender As Object, ByVal e As Global.System.EventArgs)
         Dim Container As Telerik.Web.UI.GridItem
         Dim target As Global.System.Web.UI.DataBoundLiteralControl
             target = CType(sender,Global.System.Web.UI.DataBoundLiteralControl)
@@ -284,7 +282,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         ctrl.SetStaticString(1, """ hiddenValues=""")
         ctrl.SetStaticString(2, """ title=""Copy password to clipboard"" onclick=""ProvideAccessReason(this.id, 'Copy'); return fal" & _ 
                 "se;"">")
-        AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control497
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control497
         Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 134648, 374, False})
         Return ctrl
 
@@ -293,7 +291,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     '''<summary>
     '''Generated DataBind Method.
     '''</summary>
-    Public Sub __DataBind__control497(ByVal sender As Object, ByVal e As Global.System.EventArgs)
+    Public Sub __DataBinding__control497(ByVal sender As Object, ByVal e As Global.System.EventArgs)
         Dim Container As Telerik.Web.UI.GridItem
         Dim target As Global.System.Web.UI.DataBoundLiteralControl
        
@@ -369,7 +367,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
 
         ctrl.SetStaticString(0, Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                               ")
         ctrl.SetStaticString(1, Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                ")
-        AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control499
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control499
         Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 135324, 192, False})
         Return ctrl
 
@@ -378,7 +376,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     '''<summary>
     '''Generated DataBind Method.
     '''</summary>
-    Public Sub __DataBind__control499(ByVal sender As Object, ByVal e As Global.System.EventArgs)
+    Public Sub __DataBinding__control499(ByVal sender As Object, ByVal e As Global.System.EventArgs)
         Dim Container As Telerik.Web.UI.GridItem
         Dim target As Global.System.Web.UI.DataBoundLiteralControl
       
@@ -640,7 +638,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
 
         ctrl.SetStaticString(0, Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                ")
         ctrl.SetStaticString(1, Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
-        AddHandler ctrl.DataBinding, AddressOf Me.__DataBind__control511
+        AddHandler ctrl.DataBinding, AddressOf Me.__DataBinding__control511
         Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 136906, 193, False})
         Return ctrl
 
@@ -649,7 +647,7 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     '''<summary>
     '''Generated DataBind Method.
     '''</summary>
-    Public Sub __DataBind__control511(ByVal sender As Object, ByVal e As Global.System.EventArgs)
+    Public Sub __DataBinding__control511(ByVal sender As Object, ByVal e As Global.System.EventArgs)
         Dim Container As Telerik.Web.UI.GridItem
         Dim target As Global.System.Web.UI.DataBoundLiteralControl
        

@@ -8,8 +8,6 @@ Imports Telerik.Web.UI
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     <System.Diagnostics.DebuggerNonUserCode()> _
     Private Function __BuildControl__control510() As HtmlGenericControl
         Dim adminAreaDiv As New HtmlGenericControl("div")
@@ -217,12 +215,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     <System.Diagnostics.DebuggerNonUserCode()> _
     Private Function __BuildControl__control526() As DataBoundLiteralControl
         Dim boundLiteral As New DataBoundLiteralControl(1, 1)
-        AddHandler boundLiteral.DataBinding, AddressOf Me.__DataBind__control526
+        AddHandler boundLiteral.DataBinding, AddressOf Me.__DataBinding__control526
         Me.__PageInspector_SetTraceData(New Object() {boundLiteral, Nothing, 139332, 36, False})
         Return boundLiteral
     End Function
 
-    Public Sub __DataBind__control526(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control526(ByVal sender As Object, ByVal e As EventArgs)
         Dim Container As GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         Container = CType(target.BindingContainer, GridItem)

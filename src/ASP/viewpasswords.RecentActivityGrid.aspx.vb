@@ -7,8 +7,6 @@ Imports System.Web.UI.HtmlControls
 
 Namespace ASP
     Partial Public Class passwords_shared_viewpasswords_aspx
-        Inherits Global.passwords_Shared_viewpasswords
-
         <System.Diagnostics.DebuggerNonUserCode()> _
         Private Sub __BuildControl__control651(ByVal __ctrl As Control)
             Dim literal As DataBoundLiteralControl = Me.__BuildControl__control652()
@@ -42,12 +40,12 @@ Namespace ASP
             literal.TemplateControl = Me
             literal.SetStaticString(0, vbCrLf & "                                                <div style=""word-break:break-all;"">" & vbCrLf & "                                                ")
             literal.SetStaticString(1, vbCrLf & "                                                </div>" & vbCrLf & "                                                ")
-            AddHandler literal.DataBinding, AddressOf Me.__DataBind__control656
+            AddHandler literal.DataBinding, AddressOf Me.__DataBinding__control656
             Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 157036, 183, False})
             Return literal
         End Function
 
-        Public Sub __DataBind__control656(ByVal sender As Object, ByVal e As System.EventArgs)
+        Public Sub __DataBinding__control656(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
             target.SetDataBoundString(0, System.Convert.ToString(System.Web.HttpUtility.HtmlEncode(Eval("Description")), System.Globalization.CultureInfo.CurrentCulture))

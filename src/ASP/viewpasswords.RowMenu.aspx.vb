@@ -7,8 +7,6 @@ Imports Telerik.Web.UI
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
 
     <DebuggerNonUserCode()>
     Private Function __BuildControlActionsToolbar2() As HtmlGenericControl
@@ -385,12 +383,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         Dim literal As New DataBoundLiteralControl(1, 1)
         literal.TemplateControl = Me
         literal.SetStaticString(0, vbCrLf & "                                            ")
-        AddHandler literal.DataBinding, AddressOf __DataBind__control234
+        AddHandler literal.DataBinding, AddressOf __DataBinding__control234
         Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 61831, 69, False})
         Return literal
     End Function
 
-    Public Sub __DataBind__control234(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub __DataBinding__control234(ByVal sender As Object, ByVal e As EventArgs)
         Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         Dim container As GridItem = CType(literal.BindingContainer, GridItem)
         literal.SetDataBoundString(0, Convert.ToString(Me.Eval("PasswordID"), Global.System.Globalization.CultureInfo.CurrentCulture))

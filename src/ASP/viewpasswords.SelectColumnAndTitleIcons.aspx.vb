@@ -3,8 +3,6 @@ Option Explicit On
 
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Sub __BuildControl__control235(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
     End Sub
@@ -51,12 +49,12 @@ Partial Public Class passwords_shared_viewpasswords_aspx
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControl__control241() As System.Web.UI.DataBoundLiteralControl
         Dim __ctrl As System.Web.UI.DataBoundLiteralControl = New System.Web.UI.DataBoundLiteralControl(1, 1)
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control241
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control241
         Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 62868, 43, False})
         Return __ctrl
     End Function
 
-    Public Sub __DataBind__control241(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub __DataBinding__control241(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim Container As Global.Telerik.Web.UI.GridItem
         Dim target As System.Web.UI.DataBoundLiteralControl = CType(sender, System.Web.UI.DataBoundLiteralControl)
         Container = CType(target.BindingContainer, Global.Telerik.Web.UI.GridItem)

@@ -1,7 +1,5 @@
 Namespace ASP
 Partial Public Class passwords_shared_viewpasswords_aspx
-    Inherits Global.passwords_Shared_viewpasswords
-
     Public Sub __DataBinding__control253(sender As Object, e As System.EventArgs)
 
 
@@ -220,14 +218,14 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl.TemplateControl = Me
         __ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                ")
         __ctrl.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            </div>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        ")
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control259
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control259
 
         Me.__PageInspector_SetTraceData(__ctrl, Nothing, 68390, 221, False)
         Return __ctrl
 
     End Function
 
-    Public Sub __DataBind__control259(sender As Object, e As System.EventArgs)
+    Public Sub __DataBinding__control259(sender As Object, e As System.EventArgs)
 
 
         Dim Container As Telerik.Web.UI.GridItem
@@ -319,14 +317,14 @@ Partial Public Class passwords_shared_viewpasswords_aspx
 
         __ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            <div style=""margin-right: 16px; float: left;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                ")
         __ctrl.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            </div>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control264
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control264
 
         Me.__PageInspector_SetTraceData(__ctrl, Nothing, 69240, 305, False)
         Return __ctrl
 
     End Function
 
-    Public Sub __DataBind__control264(sender As Object, e As System.EventArgs)
+    Public Sub __DataBinding__control264(sender As Object, e As System.EventArgs)
 
 
         Dim Container As Telerik.Web.UI.GridItem
@@ -352,14 +350,14 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    <div class=""multiple"" style=""margin-top: 2px;"" id=""")
         __ctrl.SetStaticString(1, """ clipValue="""" commandargument=""")
         __ctrl.SetStaticString(2, """ title=""Copy UserName to clipboard"">")
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control266
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control266
 
         Me.__PageInspector_SetTraceData(__ctrl, Nothing, 69815, 447, False)
         Return __ctrl
 
     End Function
 
-    Public Sub __DataBind__control266(sender As Object, e As System.EventArgs)
+    Public Sub __DataBinding__control266(sender As Object, e As System.EventArgs)
 
 
         Dim Container As Telerik.Web.UI.GridItem
@@ -543,14 +541,14 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl.TemplateControl = Me
         __ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
         __ctrl.SetStaticString(1, "                                            " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        ")
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control271
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control271
 
         Me.__PageInspector_SetTraceData(__ctrl, Nothing, 70844, 310, False)
         Return __ctrl
 
     End Function
 
-    Public Sub __DataBind__control271(sender As Object, e As System.EventArgs)
+    Public Sub __DataBinding__control271(sender As Object, e As System.EventArgs)
 
 
         Dim Container As Telerik.Web.UI.GridItem
@@ -614,14 +612,14 @@ Partial Public Class passwords_shared_viewpasswords_aspx
         __ctrl.TemplateControl = Me
         __ctrl.SetStaticString(0, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            ")
         __ctrl.SetStaticString(1, "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        ")
-        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBind__control274
+        AddHandler __ctrl.DataBinding, AddressOf Me.__DataBinding__control274
 
         Me.__PageInspector_SetTraceData(__ctrl, Nothing, 71637, 219, False)
         Return __ctrl
 
     End Function
 
-    Public Sub __DataBind__control274(sender As Object, e As System.EventArgs)
+    Public Sub __DataBinding__control274(sender As Object, e As System.EventArgs)
 
 
         Dim Container As Telerik.Web.UI.GridItem
