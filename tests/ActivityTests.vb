@@ -1,6 +1,6 @@
 Imports System.Text.RegularExpressions
 
-' Issue 7: the recent activity grid, screen options and grid layout actions. Each test signs in a user of its own
+' The recent activity grid, screen options and grid layout actions. Each test signs in a user of its own
 ' ("activity<list>", Admin) on a list of its own (701-704), both made here through Site.Sql.
 Public Class ActivityTests
 

@@ -1,6 +1,6 @@
 Imports Ionic.Zip
 
-' Issue 10: the list's exports and reports, on a list of this class's own (other tests change list 1's records):
+' The list's exports and reports, on a list of this class's own (other tests change list 1's records):
 ' records 1-3 of list 1 copied into it, Admin for two users of its own (one with a zip password), View for a group.
 Public Class ExportTests
     Private Shared ReadOnly Tag As String = Guid.NewGuid().ToString("N").Substring(0, 8)

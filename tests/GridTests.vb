@@ -1,6 +1,6 @@
 Imports System.Text.RegularExpressions
 
-' Issue 5: the password grid of a list (records of src/App_Data/example-data.sql, list 1 "Web Servers").
+' The password grid of a list (records of src/App_Data/example-data.sql, list 1 "Web Servers").
 Public Class GridTests
 
     Private Shared Function Titles(body As String) As String()

@@ -1,6 +1,6 @@
 Imports System.Text.RegularExpressions
 
-' Issue 9: the list administrator actions, the favourite box and the toolbar buttons, through the page.
+' The list administrator actions, the favourite box and the toolbar buttons, through the page.
 Public Class ListActionTests
 
     ' A user and a list of their own (with the given permission and records, no password), so counts are exact.

@@ -1,4 +1,4 @@
-' Issue 2: a signed-in user opens a password list (users and lists from src/App_Data/example-data.sql).
+' A signed-in user opens a password list (users and lists from src/App_Data/example-data.sql).
 Public Class OpenListTests
 
     <Fact>

@@ -1,4 +1,4 @@
-' Issue 8: acting on a record of the grid: copy to clipboard, show a password, the row menu. Each test works on a
+' Acting on a record of the grid: copy to clipboard, show a password, the row menu. Each test works on a
 ' list of its own (jsmith: Modify) holding one record, so the grid's row r0 is that record and counts are exact.
 ' Row menu items post back as '0:n', n in build order: 0 Check-In, 3 Delete, 4 Expire Password Now,
 ' 6 Remote Session Launcher with these Credentials, 7 Send Account Heartbeat Request, 9 Toggle Favorite Status.

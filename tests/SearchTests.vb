@@ -1,6 +1,6 @@
 Imports System.Text.RegularExpressions
 
-' Issue 6: the search box, the grid's filter row and the strength filter of list 1 (records 1-3 of the example data).
+' The search box, the grid's filter row and the strength filter of list 1 (records 1-3 of the example data).
 Public Class SearchTests
     Private Shared ReadOnly Records As String() = {"Web01 Administrator", "Web02 Service Account", "Load Balancer Root"}
 

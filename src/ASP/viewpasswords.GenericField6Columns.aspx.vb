@@ -40,11 +40,6 @@ Namespace ASP
             target.SetDataBoundString(1, System.Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "GenericField6").ToString()) = "", "none", "block"), CultureInfo.CurrentCulture))
         End Sub
 
-        Private Shared Function EncodeForScriptLink(ByVal value As Object) As String
-            Dim text As String = System.Convert.ToString(value, CultureInfo.CurrentCulture)
-            Return HttpUtility.HtmlAttributeEncode(HttpUtility.JavaScriptStringEncode(text).Replace("%", "\x25"))
-        End Function
-
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control384() As System.Web.UI.WebControls.Image
             Dim ctrl As System.Web.UI.WebControls.Image = New System.Web.UI.WebControls.Image()
