@@ -6,9 +6,6 @@ Imports System.Web.UI.WebControls
 Imports Passwordstate
 
 Partial Class passwords_Shared_viewpasswords
-    Inherits Page
-    Implements System.Web.SessionState.IRequiresSessionState
-
     ''' <summary>
     ''' Runs the stored validation script for one account and records whether its current password
     ''' still works. Active Directory accounts are checked against their domain; every other account

@@ -10,9 +10,6 @@ Imports System.Web.Security.AntiXss
 
 
 Partial Class passwords_Shared_viewpasswords
-    Inherits System.Web.UI.Page
-    Implements System.Web.SessionState.IRequiresSessionState
-
 
 #Region "Protected Variables"
 

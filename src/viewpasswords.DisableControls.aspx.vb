@@ -3,8 +3,6 @@ Imports Telerik.Web.UI
 Imports System.Web.UI.WebControls
 
 Partial Public Class passwords_Shared_viewpasswords
-    Inherits System.Web.UI.Page
-
     ''' <summary>
     ''' Sets which menu items and buttons are usable on this list for the given access code: "A",
     ''' "M", "V" or "G". Each combo item is found by its exact display text or value, so renaming an

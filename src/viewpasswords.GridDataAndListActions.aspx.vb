@@ -3,8 +3,6 @@ Imports System.Web.UI
 Imports Telerik.Web.UI
 
 Partial Public Class passwords_Shared_viewpasswords
-    Inherits System.Web.UI.Page
-
     ''' <summary>
     ''' Binds the password grid for the list in Session("PasswordListID"), filtered by the search
     ''' box text, and applies the user's short date pattern to every date column.

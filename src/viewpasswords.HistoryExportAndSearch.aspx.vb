@@ -12,8 +12,6 @@ Imports System.Security.Cryptography
 Imports Passwordstate
 
 Partial Class passwords_Shared_viewpasswords
-    Inherits System.Web.UI.Page
-
 #Region " Export History Button Click "
 
     Protected Sub ExportHistoryButton_Click(sender As Object, e As EventArgs) Handles ExportHistoryButton.Click

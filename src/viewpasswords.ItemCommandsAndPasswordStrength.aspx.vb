@@ -6,8 +6,6 @@ Imports Telerik.Web.UI
 Imports System.Web.UI.WebControls
 
 Partial Public Class passwords_Shared_viewpasswords
-    Inherits System.Web.UI.Page
-
     Protected Sub RadGrid1_ItemCommand(ByVal source As Object, ByVal e As Telerik.Web.UI.GridCommandEventArgs) Handles RadGrid1.ItemCommand
         If e.CommandName = "Dependencies" Then
             Dim strSplit As String = e.CommandArgument.ToString()

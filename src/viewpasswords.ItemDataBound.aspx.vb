@@ -10,8 +10,6 @@ Imports System.Drawing
 Imports System.Security.Cryptography.X509Certificates
 
 Partial Class passwords_Shared_viewpasswords
-  Inherits System.Web.UI.Page
-
   ''' <summary>
   ''' Runs once per bound grid item and sets the row menu, indicators and tooltips for one
   ''' credential. Later rules overwrite earlier ones, so the last assignment to an item's Enabled,

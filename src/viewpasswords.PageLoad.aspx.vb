@@ -5,9 +5,6 @@ Imports System.Web.UI.WebControls
 Imports Passwordstate
 
 Partial Public Class passwords_Shared_viewpasswords
-    Inherits Page
-    Implements System.Web.SessionState.IRequiresSessionState
-
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' Every request that binds the grid needs the list: the generic password fields' strength is checked against it.

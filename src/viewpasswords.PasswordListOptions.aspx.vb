@@ -12,8 +12,6 @@ Imports System.Web.UI.WebControls
 Imports Passwordstate
 
 Partial Public Class passwords_Shared_viewpasswords
-    Inherits System.Web.UI.Page
-
     ''' <summary>
     ''' Loads the access settings for Session("PasswordListID") and fills the header labels, image
     ''' and session options. It then enables or disables menu actions in both action combo boxes.

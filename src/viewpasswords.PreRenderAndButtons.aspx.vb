@@ -9,8 +9,6 @@ Imports System.Drawing.Imaging
 Imports System.Web
 
 Partial Public Class passwords_Shared_viewpasswords
-    Inherits System.Web.UI.Page
-
     Protected Sub RadGrid1_PreRender(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadGrid1.PreRender
 
         ' The generic-field password columns are hidden whenever the list is opened from

@@ -5,8 +5,6 @@ Imports System.Web
 Imports Ionic.Zip
 
 Partial Public Class passwords_Shared_viewpasswords
-    Inherits System.Web.UI.Page
-
     Protected Sub ExportButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExportButton.Click
         ' Only a permission code of "A" lets the export run. Any other value skips straight to the
         ' session cleanup and Response.End, so the response is empty.

@@ -2,8 +2,6 @@ Imports Passwordstate
 Imports PasswordstateEncryption
 
 Partial Class passwords_Shared_viewpasswords
-    Inherits System.Web.UI.Page
-
     Public Sub LaunchRemoteSession(ByVal HostID As String, ByVal PasswordID As String, ByVal BrowserBased As Boolean, ByVal AccountType As String)
 
         Dim HostName As String = ""

@@ -6,9 +6,6 @@ Imports System.Web
 Imports Passwordstate
 
 Partial Class passwords_Shared_viewpasswords
-    Inherits Page
-    Implements System.Web.SessionState.IRequiresSessionState
-
     Public Sub ApplyScreenOptions()
         ' "0" means no paging. Any other value is converted to a number, so the session must hold
         ' a whole number here.
