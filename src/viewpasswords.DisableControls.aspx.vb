@@ -18,15 +18,15 @@ Partial Public Class passwords_Shared_viewpasswords
         ' explaining why the item is unavailable.
         If Permissions = "A" Or Permissions = "M" Then
 
-            CType(ListAdminActionsComboBox.FindItemByText("Import Passwords"), RadComboBoxItem).Enabled = True
-            CType(ListAdminActionsComboBox2.FindItemByText("Import Passwords"), RadComboBoxItem).Enabled = True
+            ListAdminActionsComboBox.FindItemByText("Import Passwords").Enabled = True
+            ListAdminActionsComboBox2.FindItemByText("Import Passwords").Enabled = True
 
         Else
 
-            CType(ListAdminActionsComboBox.FindItemByText("Import Passwords"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Import Passwords").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Import Passwords").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Import Passwords"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Import Passwords").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Import Passwords").ToolTip = "You do not have the required permissions to access this feature"
 
         End If
@@ -51,22 +51,22 @@ Partial Public Class passwords_Shared_viewpasswords
 
             ' RecycleBin is looked up by value, not by text, so changing its caption does not
             ' affect this lookup.
-            CType(ListAdminActionsComboBox.FindItemByValue("RecycleBin"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByValue("RecycleBin").Enabled = False
             ListAdminActionsComboBox.FindItemByValue("RecycleBin").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByValue("RecycleBin"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByValue("RecycleBin").Enabled = False
             ListAdminActionsComboBox2.FindItemByValue("RecycleBin").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes").ToolTip = "You do not have the required permissions to access this feature"
 
         End If
@@ -86,22 +86,22 @@ Partial Public Class passwords_Shared_viewpasswords
                 AddButton2.ToolTip = "You do not have the required permissions to access this feature"
             End If
 
-            CType(ListAdminActionsComboBox.FindItemByValue("RecycleBin"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByValue("RecycleBin").Enabled = False
             ListAdminActionsComboBox.FindItemByValue("RecycleBin").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByValue("RecycleBin"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByValue("RecycleBin").Enabled = False
             ListAdminActionsComboBox2.FindItemByValue("RecycleBin").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes").ToolTip = "You do not have the required permissions to access this feature"
 
         End If
@@ -133,26 +133,26 @@ Partial Public Class passwords_Shared_viewpasswords
             ' Field 2 gates both bulk delete and the checkbox toggle. The two items belong
             ' together, since the checkboxes only serve bulk delete.
             If SplitPermissions(2) = "False" Then
-                CType(ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords"), RadComboBoxItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords").Enabled = False
                 ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords").ToolTip = "You do not have the required permissions to access this feature"
 
-                CType(ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords"), RadComboBoxItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords").Enabled = False
                 ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords").ToolTip = "You do not have the required permissions to access this feature"
 
-                CType(ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes"), RadComboBoxItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes").Enabled = False
                 ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes").ToolTip = "You do not have the required permissions to access this feature"
 
-                CType(ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes"), RadComboBoxItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes").Enabled = False
                 ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes").ToolTip = "You do not have the required permissions to access this feature"
             End If
 
             ' For modify users the recycle bin is withheld when EmptyRecycleAdmin is the string
             ' "True". Guest and view users always lose it.
             If Session("EmptyRecycleAdmin") = "True" Then
-                CType(ListAdminActionsComboBox.FindItemByValue("RecycleBin"), RadComboBoxItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByValue("RecycleBin").Enabled = False
                 ListAdminActionsComboBox.FindItemByValue("RecycleBin").ToolTip = "You do not have the required permissions to access this feature"
 
-                CType(ListAdminActionsComboBox2.FindItemByValue("RecycleBin"), RadComboBoxItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByValue("RecycleBin").Enabled = False
                 ListAdminActionsComboBox2.FindItemByValue("RecycleBin").ToolTip = "You do not have the required permissions to access this feature"
             End If
 
@@ -165,108 +165,108 @@ Partial Public Class passwords_Shared_viewpasswords
             ' For non-admins, viewing list permissions depends only on this session flag, not on
             ' the access level.
             If Session("AllowViewPasswordListPermissions") = True Then
-                CType(ListAdminActionsComboBox.FindItemByText("View Password List Permissions"), RadComboBoxItem).Enabled = True
+                ListAdminActionsComboBox.FindItemByText("View Password List Permissions").Enabled = True
 
             Else
-                CType(ListAdminActionsComboBox.FindItemByText("View Password List Permissions"), RadComboBoxItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByText("View Password List Permissions").Enabled = False
                 ListAdminActionsComboBox.FindItemByText("View Password List Permissions").ToolTip = "You do not have the required permissions to access this feature"
             End If
 
             ' From here down the same set of items is disabled on the first combo. The second
             ' combo repeats the set below, so add or remove items in both places.
-            CType(ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox.FindItemByText("Bulk Update Password Reset Options"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Bulk Update Password Reset Options").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Bulk Update Password Reset Options").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox.FindItemByText("Edit Password List Properties"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Edit Password List Properties").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Edit Password List Properties").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox.FindItemByText("Save Password List as Template"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Save Password List as Template").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Save Password List as Template").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox.FindItemByText("Delete Password List"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Delete Password List").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Delete Password List").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox.FindItemByText("Standard Permissions Report"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Standard Permissions Report").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Standard Permissions Report").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox.FindItemByText("Enumerated Permissions Report"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Enumerated Permissions Report").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Enumerated Permissions Report").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox.FindItemByText("Password Strength Report"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Password Strength Report").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Password Strength Report").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox.FindItemByText("All Passwords Report"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("All Passwords Report").Enabled = False
             ListAdminActionsComboBox.FindItemByText("All Passwords Report").ToolTip = "You do not have the required permissions to access this feature"
 
             ' This item may be absent from the menu, so it is checked before use. The other
             ' lookups assume their item exists.
             If ListAdminActionsComboBox.FindItemByText("View Password Reset Dependencies") IsNot Nothing Then
-                CType(ListAdminActionsComboBox.FindItemByText("View Password Reset Dependencies"), RadComboBoxItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByText("View Password Reset Dependencies").Enabled = False
                 ListAdminActionsComboBox.FindItemByText("View Password Reset Dependencies").ToolTip = "You do not have the required permissions to access this feature"
             End If
 
-            CType(ListAdminActionsComboBox.FindItemByText("All Password History Report"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("All Password History Report").Enabled = False
             ListAdminActionsComboBox.FindItemByText("All Password History Report").ToolTip = "You do not have the required permissions to access this feature"
 
             ' Unlike the items around it, this one is disabled on both combos in one place. The
             ' "ListAdminActionsComboBox2" section below does not repeat it.
-            CType(ListAdminActionsComboBox.FindItemByText("Have I Been Pwned Compromises"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Have I Been Pwned Compromises").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Have I Been Pwned Compromises").ToolTip = "You do not have the required permissions to access this feature"
-            CType(ListAdminActionsComboBox2.FindItemByText("Have I Been Pwned Compromises"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Have I Been Pwned Compromises").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Have I Been Pwned Compromises").ToolTip = "You do not have the required permissions to access this feature"
 
             ' Same flag check as for the first combo. The two checks must agree, or the two menus
             ' will differ.
             If Session("AllowViewPasswordListPermissions") = True Then
-                CType(ListAdminActionsComboBox2.FindItemByText("View Password List Permissions"), RadComboBoxItem).Enabled = True
+                ListAdminActionsComboBox2.FindItemByText("View Password List Permissions").Enabled = True
             Else
-                CType(ListAdminActionsComboBox2.FindItemByText("View Password List Permissions"), RadComboBoxItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("View Password List Permissions").Enabled = False
                 ListAdminActionsComboBox2.FindItemByText("View Password List Permissions").ToolTip = "You do not have the required permissions to access this feature"
             End If
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Bulk Update Password Reset Options"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Bulk Update Password Reset Options").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Bulk Update Password Reset Options").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Edit Password List Properties"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Edit Password List Properties").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Edit Password List Properties").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Save Password List as Template"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Save Password List as Template").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Save Password List as Template").ToolTip = "You do not have the required permissions to access this feature"
 
             ' For "M" it is re-enabled on both combos further down.
-            CType(ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Delete Password List"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Delete Password List").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Delete Password List").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Standard Permissions Report"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Standard Permissions Report").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Standard Permissions Report").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Enumerated Permissions Report"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Enumerated Permissions Report").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Enumerated Permissions Report").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Password Strength Report"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Password Strength Report").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Password Strength Report").ToolTip = "You do not have the required permissions to access this feature"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("All Passwords Report"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("All Passwords Report").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("All Passwords Report").ToolTip = "You do not have the required permissions to access this feature"
 
             If ListAdminActionsComboBox2.FindItemByText("View Password Reset Dependencies") IsNot Nothing Then
-                CType(ListAdminActionsComboBox2.FindItemByText("View Password Reset Dependencies"), RadComboBoxItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("View Password Reset Dependencies").Enabled = False
                 ListAdminActionsComboBox2.FindItemByText("View Password Reset Dependencies").ToolTip = "You do not have the required permissions to access this feature"
             End If
 
-            CType(ListAdminActionsComboBox2.FindItemByText("All Password History Report"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("All Password History Report").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("All Password History Report").ToolTip = "You do not have the required permissions to access this feature"
 
         End If
@@ -275,9 +275,9 @@ Partial Public Class passwords_Shared_viewpasswords
         ' above. This block must stay after that block, or the toggle stays disabled for them.
         If Permissions = "M" Then
 
-            CType(ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs"), RadComboBoxItem).Enabled = True
+            ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs").Enabled = True
             ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs").ToolTip = ""
-            CType(ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs"), RadComboBoxItem).Enabled = True
+            ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs").Enabled = True
             ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs").ToolTip = ""
 
         End If
@@ -289,10 +289,10 @@ Partial Public Class passwords_Shared_viewpasswords
 
             ' Both combos get the same feature-disabled tooltip so users see the same reason in
             ' either menu.
-            CType(ListAdminActionsComboBox.FindItemByText("Save Password List as Template"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox.FindItemByText("Save Password List as Template").Enabled = False
             ListAdminActionsComboBox.FindItemByText("Save Password List as Template").ToolTip = "This feature has been disabled by the Security Administrators of Passwordstate"
 
-            CType(ListAdminActionsComboBox2.FindItemByText("Save Password List as Template"), RadComboBoxItem).Enabled = False
+            ListAdminActionsComboBox2.FindItemByText("Save Password List as Template").Enabled = False
             ListAdminActionsComboBox2.FindItemByText("Save Password List as Template").ToolTip = "This feature has been disabled by the Security Administrators of Passwordstate"
 
         End If
@@ -319,9 +319,9 @@ Partial Public Class passwords_Shared_viewpasswords
                 Exit Sub
             End If
 
-            CType(ListAdminActionsComboBox.FindItemByText("Delete Password List"), RadComboBoxItem).Enabled = True
+            ListAdminActionsComboBox.FindItemByText("Delete Password List").Enabled = True
             ListAdminActionsComboBox.FindItemByText("Delete Password List").ToolTip = ""
-            CType(ListAdminActionsComboBox2.FindItemByText("Delete Password List"), RadComboBoxItem).Enabled = True
+            ListAdminActionsComboBox2.FindItemByText("Delete Password List").Enabled = True
             ListAdminActionsComboBox2.FindItemByText("Delete Password List").ToolTip = ""
         End If
 

@@ -107,7 +107,7 @@ Partial Class passwords_Shared_viewpasswords
         MenuOptions = PasswordID & "¿" & Title & "¿" & PasswordList & "¿" & PasswordListID & "¿" & FavoritePasswordID & "¿" & LinkID & "¿" & Permissions & "¿" & UserName & "¿" & Description & "¿" & TreePath & "¿" & ValidationScriptID & "¿" & AllowEditPassword & "¿" & ChangeOnCheckin & "¿" & HostID & "¿" & AccountType & "¿" & RequiresCheckOut
 
         If Session("PasswordListEnabledForReset") = False Then
-          CType(rowMenu.FindItemByText("View Password Reset Dependencies"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("View Password Reset Dependencies").Enabled = False
           CType(rowMenu.FindItemByText("View Password Reset Dependencies"), WebControl).ToolTip = "This records' Password List has not been configured to allow Password Resets."
         End If
 
@@ -135,27 +135,27 @@ Partial Class passwords_Shared_viewpasswords
         ' defines them.
         Select Case Permissions
           Case "V"
-            CType(rowMenu.FindItemByText("View Individual Password Permissions"), Telerik.Web.UI.RadMenuItem).Enabled = False
+            rowMenu.FindItemByText("View Individual Password Permissions").Enabled = False
             CType(rowMenu.FindItemByText("View Individual Password Permissions"), WebControl).ToolTip = "You do not have the required permissions to access this feature"
-            CType(rowMenu.FindItemByText("Copy or Move to Different Password List"), Telerik.Web.UI.RadMenuItem).Enabled = False
+            rowMenu.FindItemByText("Copy or Move to Different Password List").Enabled = False
             CType(rowMenu.FindItemByText("Copy or Move to Different Password List"), WebControl).ToolTip = "You do not have the required permissions to access this feature"
-            CType(rowMenu.FindItemByText("Unlink Password"), Telerik.Web.UI.RadMenuItem).Enabled = False
+            rowMenu.FindItemByText("Unlink Password").Enabled = False
             CType(rowMenu.FindItemByText("Unlink Password"), WebControl).ToolTip = "You do not have the required permissions to access this feature"
-            CType(rowMenu.FindItemByText("Unlink & Delete Password"), Telerik.Web.UI.RadMenuItem).Enabled = False
+            rowMenu.FindItemByText("Unlink & Delete Password").Enabled = False
             CType(rowMenu.FindItemByText("Unlink & Delete Password"), WebControl).ToolTip = "You do not have the required permissions to access this feature"
-            CType(rowMenu.FindItemByText("Delete"), Telerik.Web.UI.RadMenuItem).Enabled = False
+            rowMenu.FindItemByText("Delete").Enabled = False
             CType(rowMenu.FindItemByText("Delete"), WebControl).ToolTip = "You do not have the required permissions to access this feature"
 
             If Session("ExpireNowViewAccess") = "False" Then
-              CType(rowMenu.FindItemByText("Expire Password Now"), Telerik.Web.UI.RadMenuItem).Enabled = False
+              rowMenu.FindItemByText("Expire Password Now").Enabled = False
               CType(rowMenu.FindItemByText("Expire Password Now"), WebControl).ToolTip = "You do not have the required permissions to access this feature"
             End If
 
           Case "M"
-            CType(rowMenu.FindItemByText("View Individual Password Permissions"), Telerik.Web.UI.RadMenuItem).Enabled = False
+            rowMenu.FindItemByText("View Individual Password Permissions").Enabled = False
             CType(rowMenu.FindItemByText("View Individual Password Permissions"), WebControl).ToolTip = "You do not have the required permissions to access this feature"
-            CType(rowMenu.FindItemByText("Copy or Move to Different Password List"), Telerik.Web.UI.RadMenuItem).Enabled = True
-            CType(rowMenu.FindItemByText("Delete"), Telerik.Web.UI.RadMenuItem).Enabled = True
+            rowMenu.FindItemByText("Copy or Move to Different Password List").Enabled = True
+            rowMenu.FindItemByText("Delete").Enabled = True
 
             ' The "Modify" setting is colon-separated. Part 1 governs unlink and part 2 governs
             ' delete; part 0 is not read here. For example, "True:False:True" disables both unlink
@@ -164,21 +164,21 @@ Partial Class passwords_Shared_viewpasswords
             UnpackedPermissions = Session("ModifyPermissions").Split(New Char() {":"c})
 
             If UnpackedPermissions(1) = "False" Then
-              CType(rowMenu.FindItemByText("Unlink Password"), Telerik.Web.UI.RadMenuItem).Enabled = False
+              rowMenu.FindItemByText("Unlink Password").Enabled = False
               CType(rowMenu.FindItemByText("Unlink Password"), WebControl).ToolTip = "You do not have the required permissions to access this feature. The System Setting for Modify rights does not allow editing of records."
-              CType(rowMenu.FindItemByText("Unlink & Delete Password"), Telerik.Web.UI.RadMenuItem).Enabled = False
+              rowMenu.FindItemByText("Unlink & Delete Password").Enabled = False
               CType(rowMenu.FindItemByText("Unlink & Delete Password"), WebControl).ToolTip = "You do not have the required permissions to access this feature. The System Setting for Modify rights does not allow editing of records."
             End If
 
             If UnpackedPermissions(2) = "False" Then
-              CType(rowMenu.FindItemByText("Delete"), Telerik.Web.UI.RadMenuItem).Enabled = False
+              rowMenu.FindItemByText("Delete").Enabled = False
               CType(rowMenu.FindItemByText("Delete"), WebControl).ToolTip = "You do not have the required permissions to access this feature. The System Setting for Modify rights does not allow deleting of records."
             End If
 
           Case "A"
-            CType(rowMenu.FindItemByText("View Individual Password Permissions"), Telerik.Web.UI.RadMenuItem).Enabled = True
-            CType(rowMenu.FindItemByText("Copy or Move to Different Password List"), Telerik.Web.UI.RadMenuItem).Enabled = True
-            CType(rowMenu.FindItemByText("Delete"), Telerik.Web.UI.RadMenuItem).Enabled = True
+            rowMenu.FindItemByText("View Individual Password Permissions").Enabled = True
+            rowMenu.FindItemByText("Copy or Move to Different Password List").Enabled = True
+            rowMenu.FindItemByText("Delete").Enabled = True
         End Select
 
         If Permissions = "V" Then
@@ -186,7 +186,7 @@ Partial Class passwords_Shared_viewpasswords
           ' other value disables it.
           If Session("EnableCompareScreen").ToString() = "1" Or Session("EnableCompareScreen").ToString() = "6" Or Session("EnableCompareScreen").ToString() = "11" Or Session("EnableCompareScreen").ToString() = "16" Then
           Else
-            CType(rowMenu.FindItemByText("View & Compare History of Changes"), Telerik.Web.UI.RadMenuItem).Enabled = False
+            rowMenu.FindItemByText("View & Compare History of Changes").Enabled = False
             CType(rowMenu.FindItemByText("View & Compare History of Changes"), WebControl).ToolTip = "A System Setting, in conjuction with your permissions, has disabled this menu item for your account."
           End If
         End If
@@ -195,7 +195,7 @@ Partial Class passwords_Shared_viewpasswords
           ' For "M" rows the allowed values are 5, 6, 15 and 16.
           If Session("EnableCompareScreen").ToString() = "5" Or Session("EnableCompareScreen").ToString() = "6" Or Session("EnableCompareScreen").ToString() = "15" Or Session("EnableCompareScreen").ToString() = "16" Then
           Else
-            CType(rowMenu.FindItemByText("View & Compare History of Changes"), Telerik.Web.UI.RadMenuItem).Enabled = False
+            rowMenu.FindItemByText("View & Compare History of Changes").Enabled = False
             CType(rowMenu.FindItemByText("View & Compare History of Changes"), WebControl).ToolTip = "A System Setting, in conjuction with your permissions, has disabled this menu item for your account."
           End If
         End If
@@ -204,7 +204,7 @@ Partial Class passwords_Shared_viewpasswords
           ' For "A" rows the allowed values are 10, 11, 15 and 16.
           If Session("EnableCompareScreen").ToString() = "10" Or Session("EnableCompareScreen").ToString() = "11" Or Session("EnableCompareScreen").ToString() = "15" Or Session("EnableCompareScreen").ToString() = "16" Then
           Else
-            CType(rowMenu.FindItemByText("View & Compare History of Changes"), Telerik.Web.UI.RadMenuItem).Enabled = False
+            rowMenu.FindItemByText("View & Compare History of Changes").Enabled = False
             CType(rowMenu.FindItemByText("View & Compare History of Changes"), WebControl).ToolTip = "A System Setting, in conjuction with your permissions, has disabled this menu item for your account."
           End If
         End If
@@ -212,24 +212,24 @@ Partial Class passwords_Shared_viewpasswords
         ' "0" disables the compare screen for every permission level. It also covers a Permissions
         ' value outside V/M/A, which the three checks above leave untouched.
         If Session("EnableCompareScreen").ToString() = "0" Then
-          CType(rowMenu.FindItemByText("View & Compare History of Changes"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("View & Compare History of Changes").Enabled = False
           CType(rowMenu.FindItemByText("View & Compare History of Changes"), WebControl).ToolTip = "A System Setting, in conjuction with your permissions, has disabled this menu item for your account."
         End If
 
         ' This only shows the link items. Nothing here hides them when LinkID is empty.
         If LinkID <> "" Then
-          CType(rowMenu.FindItemByText("View Linked Passwords"), Telerik.Web.UI.RadMenuItem).Visible = True
-          CType(rowMenu.FindItemByText("Unlink Password"), Telerik.Web.UI.RadMenuItem).Visible = True
-          CType(rowMenu.FindItemByText("Unlink & Delete Password"), Telerik.Web.UI.RadMenuItem).Visible = True
+          rowMenu.FindItemByText("View Linked Passwords").Visible = True
+          rowMenu.FindItemByText("Unlink Password").Visible = True
+          rowMenu.FindItemByText("Unlink & Delete Password").Visible = True
         End If
 
         If Session("PrivatePasswordList") = "True" Then
-          CType(rowMenu.FindItemByText("Copy or Email Password Permalink"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Copy or Email Password Permalink").Enabled = False
           CType(rowMenu.FindItemByText("Copy or Email Password Permalink"), WebControl).ToolTip = "You do not have the required permissions to access this feature"
         End If
 
         ' Check-In menu item will be hidden by default, and only shown if the user has permissions to check a password in/out
-        CType(rowMenu.FindItemByText("Check-In Password"), Telerik.Web.UI.RadMenuItem).Visible = False
+        rowMenu.FindItemByText("Check-In Password").Visible = False
 
 
         If TypeOf e.Item Is GridDataItem Then
@@ -356,9 +356,9 @@ Partial Class passwords_Shared_viewpasswords
 
               ' Check if this Credential is checked out to them
               If CheckOutUserID = Session("UserID") Then
-                CType(rowMenu.FindItemByText("Check-In Password"), Telerik.Web.UI.RadMenuItem).Visible = True
+                rowMenu.FindItemByText("Check-In Password").Visible = True
               ElseIf Session("NavigatedFromAdministration") = "True" Then
-                CType(rowMenu.FindItemByText("Check-In Password"), Telerik.Web.UI.RadMenuItem).Visible = True
+                rowMenu.FindItemByText("Check-In Password").Visible = True
               End If
 
 
@@ -413,7 +413,7 @@ Partial Class passwords_Shared_viewpasswords
           ' The launcher stays available when the credential is checked out to the current user.
           If RequiresCheckOut = "True" And CheckOutUserID <> "" Then
             If CheckOutUserID <> Session("UserID") Then
-              CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), Telerik.Web.UI.RadMenuItem).Enabled = False
+              rowMenu.FindItemByText("Remote Session Launcher with these Credentials").Enabled = False
               CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), WebControl).ToolTip = "The selected Credential is checked out to another user, and you cannot authenticate with it until it's checked back in."
             End If
           End If
@@ -442,13 +442,13 @@ Partial Class passwords_Shared_viewpasswords
           ' These database account types never get the launcher from this grid, whatever the
           ' launch mode.
           If AccountType = "MariaDB" Or AccountType = "MySQL Server" Or AccountType = "Oracle DB Server" Or AccountType = "PostgreSQL" Then
-            CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), Telerik.Web.UI.RadMenuItem).Visible = False
+            rowMenu.FindItemByText("Remote Session Launcher with these Credentials").Visible = False
           End If
 
           If BrowserOrClientToLaunch Then
             ' These account types lose the launcher only when BrowserOrClientToLaunch is True.
             If AccountType = "Teamviewer" Or AccountType = "MS SQL Server" Or AccountType = "" Or AccountType = "" Or AccountType = "" Then
-              CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), Telerik.Web.UI.RadMenuItem).Visible = False
+              rowMenu.FindItemByText("Remote Session Launcher with these Credentials").Visible = False
             End If
           End If
 
@@ -478,7 +478,7 @@ Partial Class passwords_Shared_viewpasswords
 
         ' Applies whether or not the credential is currently checked out.
         If RequiresCheckOut = "True" Then
-          CType(rowMenu.FindItemByText("Send Self Destruct Message"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Send Self Destruct Message").Enabled = False
           CType(rowMenu.FindItemByText("Send Self Destruct Message"), WebControl).ToolTip = "You cannot send Self Destruct Messages for passwords which have the Check Out option enabled."
         End If
 
@@ -494,13 +494,13 @@ Partial Class passwords_Shared_viewpasswords
             HeartbeatRadToolTip.Visible = False
           End If
 
-          CType(rowMenu.FindItemByText("Send Account Heartbeat Request"), Telerik.Web.UI.RadMenuItem).Visible = False
+          rowMenu.FindItemByText("Send Account Heartbeat Request").Visible = False
         End If
 
         ' This reads the list-level combo box, so its items must already be enabled or disabled
         ' before the grid binds.
         If ListAdminActionsComboBox.FindItemByText("View Password List Permissions").Enabled = False Then
-          CType(rowMenu.FindItemByText("View Individual Password Permissions"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("View Individual Password Permissions").Enabled = False
           CType(rowMenu.FindItemByText("View Individual Password Permissions"), WebControl).ToolTip = "You do not have the required permissions to access this feature"
         End If
 
@@ -508,138 +508,138 @@ Partial Class passwords_Shared_viewpasswords
         ' setting allows it and the list permission is not "A", the item is enabled again and its
         ' tooltip cleared. Moving this block earlier would let those rules disable it again.
         If Session("AllowViewPasswordListPermissions") = True And Session("PasswordListPermissions") <> "A" Then
-          CType(rowMenu.FindItemByText("View Individual Password Permissions"), Telerik.Web.UI.RadMenuItem).Enabled = True
+          rowMenu.FindItemByText("View Individual Password Permissions").Enabled = True
           CType(rowMenu.FindItemByText("View Individual Password Permissions"), WebControl).ToolTip = ""
         End If
 
         If RecentActivityPanel.Visible = False Then
-          CType(rowMenu.FindItemByText("Filter Recent Activity on this Record"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Filter Recent Activity on this Record").Enabled = False
         End If
 
         If Session("ShowSelfDestructPassword") = "False" Then
-          CType(rowMenu.FindItemByText("Send Self Destruct Message"), Telerik.Web.UI.RadMenuItem).Visible = False
+          rowMenu.FindItemByText("Send Self Destruct Message").Visible = False
         End If
 
         ' When several heartbeat rules apply, the tooltip from the last one below is the one
         ' shown. For example, a row with ValidationScriptID "0" and heartbeat off shows the
         ' heartbeat-option text.
         If ValidationScriptID = "0" Then
-          CType(rowMenu.FindItemByText("Send Account Heartbeat Request"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Send Account Heartbeat Request").Enabled = False
           CType(rowMenu.FindItemByText("Send Account Heartbeat Request"), WebControl).ToolTip = "You have not associated a Password Validation Script with this record"
         End If
 
         If HeartbeatEnabled = "False" Then
-          CType(rowMenu.FindItemByText("Send Account Heartbeat Request"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Send Account Heartbeat Request").Enabled = False
           CType(rowMenu.FindItemByText("Send Account Heartbeat Request"), WebControl).ToolTip = "This account does not have the Heartbeat Option enabled."
         End If
 
         ' The launcher needs both a list enabled for resets and a HostID on the row.
         If Session("PasswordListEnabledForReset") = False Then
-          CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), Telerik.Web.UI.RadMenuItem).Visible = False
+          rowMenu.FindItemByText("Remote Session Launcher with these Credentials").Visible = False
         Else
           If HostID = "" Then
-            CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), Telerik.Web.UI.RadMenuItem).Visible = False
+            rowMenu.FindItemByText("Remote Session Launcher with these Credentials").Visible = False
           End If
         End If
 
         If Session("RSLMatchingPasswords") = "False" Or (Session("BrowserRSL") = "False" And Session("ClientRSL") = "False") Then
-          CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), Telerik.Web.UI.RadMenuItem).Visible = False
+          rowMenu.FindItemByText("Remote Session Launcher with these Credentials").Visible = False
         End If
 
 
         ' This runs after the permission cases, so it disables these items even for "A" rows.
         If Session("NavigatedFromAdministration") = "True" Or Session("ImpersonatingUser") = "True" Then
-          CType(rowMenu.FindItemByText("View & Compare History of Changes"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("View & Compare History of Changes").Enabled = False
           CType(rowMenu.FindItemByText("View & Compare History of Changes"), WebControl).ToolTip = "You cannot use this feature when navigation from the Administration area, or when impersonating a user."
 
-          CType(rowMenu.FindItemByText("Toggle Favorite Status"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Toggle Favorite Status").Enabled = False
           CType(rowMenu.FindItemByText("Toggle Favorite Status"), WebControl).ToolTip = "You cannot use this feature when navigation from the Administration area, or when impersonating a user."
 
-          CType(rowMenu.FindItemByText("Copy or Move to Different Password List"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Copy or Move to Different Password List").Enabled = False
           CType(rowMenu.FindItemByText("Copy or Move to Different Password List"), WebControl).ToolTip = "You cannot use this feature when navigation from the Administration area, or when impersonating a user."
 
-          CType(rowMenu.FindItemByText("Delete"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Delete").Enabled = False
           CType(rowMenu.FindItemByText("Delete"), WebControl).ToolTip = "You cannot use this feature when navigation from the Administration area, or when impersonating a user."
 
-          CType(rowMenu.FindItemByText("Expire Password Now"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Expire Password Now").Enabled = False
           CType(rowMenu.FindItemByText("Expire Password Now"), WebControl).ToolTip = "You cannot use this feature when navigation from the Administration area, or when impersonating a user."
 
-          CType(rowMenu.FindItemByText("Unlink Password"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Unlink Password").Enabled = False
           CType(rowMenu.FindItemByText("Unlink Password"), WebControl).ToolTip = "You cannot use this feature when navigation from the Administration area, or when impersonating a user."
 
-          CType(rowMenu.FindItemByText("Unlink & Delete Password"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Unlink & Delete Password").Enabled = False
           CType(rowMenu.FindItemByText("Unlink & Delete Password"), WebControl).ToolTip = "You cannot use this feature when navigation from the Administration area, or when impersonating a user."
 
-          CType(rowMenu.FindItemByText("Send Self Destruct Message"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Send Self Destruct Message").Enabled = False
           CType(rowMenu.FindItemByText("Send Self Destruct Message"), WebControl).ToolTip = "You cannot use this feature when navigation from the Administration area, or when impersonating a user."
 
-          CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Remote Session Launcher with these Credentials").Enabled = False
           CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), WebControl).ToolTip = "You cannot use this feature when navigation from the Administration area, or when impersonating a user."
         End If
 
         If Session("AllowDocuments") = False Then
-          CType(rowMenu.FindItemByText("View Documents"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("View Documents").Enabled = False
           CType(rowMenu.FindItemByText("View Documents"), WebControl).ToolTip = "This feature has been disabled by your Passwordstate Security Administrator(s)"
         End If
 
         If PasswordResetEnabled = "False" Then
-          CType(rowMenu.FindItemByText("Expire Password Now"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Expire Password Now").Enabled = False
           CType(rowMenu.FindItemByText("Expire Password Now"), WebControl).ToolTip = "This feature is only used for records which are enabled for Password Resets."
         End If
 
         If SiteID <> "0" Then
-          CType(rowMenu.FindItemByText("Send Account Heartbeat Request"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Send Account Heartbeat Request").Enabled = False
           CType(rowMenu.FindItemByText("Send Account Heartbeat Request"), WebControl).ToolTip = "You cannot do live Account Heartbeats for Remote Site Locations - these can only be scheduled."
         End If
 
         ' These are disabled without a new tooltip, so any tooltip set earlier stays.
         If Session("PassiveNode") = True Then
-          CType(rowMenu.FindItemByText("Send Self Destruct Message"), Telerik.Web.UI.RadMenuItem).Enabled = False
-          CType(rowMenu.FindItemByText("Check-In Password"), Telerik.Web.UI.RadMenuItem).Enabled = False
-          CType(rowMenu.FindItemByText("Toggle Favorite Status"), Telerik.Web.UI.RadMenuItem).Enabled = False
-          CType(rowMenu.FindItemByText("Copy or Move to Different Password List"), Telerik.Web.UI.RadMenuItem).Enabled = False
-          CType(rowMenu.FindItemByText("Delete"), Telerik.Web.UI.RadMenuItem).Enabled = False
-          CType(rowMenu.FindItemByText("Expire Password Now"), Telerik.Web.UI.RadMenuItem).Enabled = False
-          CType(rowMenu.FindItemByText("Unlink Password"), Telerik.Web.UI.RadMenuItem).Enabled = False
-          CType(rowMenu.FindItemByText("Unlink & Delete Password"), Telerik.Web.UI.RadMenuItem).Enabled = False
-          CType(rowMenu.FindItemByText("Send Account Heartbeat Request"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Send Self Destruct Message").Enabled = False
+          rowMenu.FindItemByText("Check-In Password").Enabled = False
+          rowMenu.FindItemByText("Toggle Favorite Status").Enabled = False
+          rowMenu.FindItemByText("Copy or Move to Different Password List").Enabled = False
+          rowMenu.FindItemByText("Delete").Enabled = False
+          rowMenu.FindItemByText("Expire Password Now").Enabled = False
+          rowMenu.FindItemByText("Unlink Password").Enabled = False
+          rowMenu.FindItemByText("Unlink & Delete Password").Enabled = False
+          rowMenu.FindItemByText("Send Account Heartbeat Request").Enabled = False
         End If
 
         ' A value other than "0" marks a login through a remote site.
         If System.Web.HttpContext.Current.Session("UserAccountSiteID") <> "0" Then
-          CType(rowMenu.FindItemByText("Send Account Heartbeat Request"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Send Account Heartbeat Request").Enabled = False
           CType(rowMenu.FindItemByText("Send Account Heartbeat Request"), WebControl).ToolTip = "This feature is not available for Remote Site login accounts."
 
-          CType(rowMenu.FindItemByText("Copy or Move to Different Password List"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Copy or Move to Different Password List").Enabled = False
           CType(rowMenu.FindItemByText("Copy or Move to Different Password List"), WebControl).ToolTip = "This feature is not available for Remote Site login accounts."
 
-          CType(rowMenu.FindItemByText("Send Self Destruct Message"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Send Self Destruct Message").Enabled = False
           CType(rowMenu.FindItemByText("Send Self Destruct Message"), WebControl).ToolTip = "This feature is not available for Remote Site login accounts."
 
-          CType(rowMenu.FindItemByText("Copy or Email Password Permalink"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Copy or Email Password Permalink").Enabled = False
           CType(rowMenu.FindItemByText("Copy or Email Password Permalink"), WebControl).ToolTip = "This feature is not available for Remote Site login accounts."
         End If
 
 
         If Session("HidePasswords") = "True" Then
-          CType(rowMenu.FindItemByText("Send Self Destruct Message"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Send Self Destruct Message").Enabled = False
           CType(rowMenu.FindItemByText("Send Self Destruct Message"), WebControl).ToolTip = "This feature is not available as your Administrator has hidden the value of Passwords from you."
         End If
 
 
         If Session("ShowEmailPermalinks") = "False" Then
-          CType(rowMenu.FindItemByText("Copy or Email Password Permalink"), Telerik.Web.UI.RadMenuItem).Visible = False
+          rowMenu.FindItemByText("Copy or Email Password Permalink").Visible = False
         End If
 
         ' Check the "Provide Access Reason" setting
         If ProvideAccessReason = "True" Then
-          CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), Telerik.Web.UI.RadMenuItem).Enabled = False
+          rowMenu.FindItemByText("Remote Session Launcher with these Credentials").Enabled = False
           CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), WebControl).ToolTip = "As this Password List has the option 'Provide a Reason selected, you must open the password record and launch the session from there."
-        ElseIf CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), Telerik.Web.UI.RadMenuItem).Visible Then
+        ElseIf rowMenu.FindItemByText("Remote Session Launcher with these Credentials").Visible Then
           If (SessionRecording = "True" Or Session("RecordSessions") = "True") And Session("BrowserRSL") = True And Session("DefaultRSL") = "True" And Session("SessionRecordingWarning") = "True" Then
             CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), WebControl).ToolTip = "This Remote Session will be recorded."
-            CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), Telerik.Web.UI.RadMenuItem).ForeColor = Color.Red
-            CType(rowMenu.FindItemByText("Remote Session Launcher with these Credentials"), Telerik.Web.UI.RadMenuItem).ImageUrl = "/images/red-launcher-16.png"
+            rowMenu.FindItemByText("Remote Session Launcher with these Credentials").ForeColor = Color.Red
+            rowMenu.FindItemByText("Remote Session Launcher with these Credentials").ImageUrl = "/images/red-launcher-16.png"
           End If
         End If
 

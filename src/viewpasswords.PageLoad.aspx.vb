@@ -34,8 +34,7 @@ Partial Public Class passwords_Shared_viewpasswords
             HideRecentActivityGrid()
             QueryDeletedPasswordsCount()
 
-            Dim tempPasswordListID As String = Session("PasswordListID")
-            Dim documentCount As Integer = PasswordList.CountPasswordListDocuments(tempPasswordListID)
+            Dim documentCount As Integer = PasswordList.CountPasswordListDocuments(Session("PasswordListID"))
 
             ' Both buttons get the count because either toolbar may be the visible one.
             DocumentsButton.Text = "Documents (" & documentCount & ")"
@@ -79,13 +78,13 @@ Partial Public Class passwords_Shared_viewpasswords
                 ' exactly that text or value in the combo box markup. A missing or renamed item
                 ' returns Nothing and throws on .Enabled. Each change is made on both toolbars
                 ' because either or both can be shown.
-                CType(ListAdminActionsComboBox.FindItemByValue("RecycleBin"), ControlItem).Enabled = True
-                CType(ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox.FindItemByText("Delete Password List"), ControlItem).Enabled = True
-                CType(ListAdminActionsComboBox.FindItemByText("Save Password List as Template"), ControlItem).Enabled = True
-                CType(ListAdminActionsComboBox.FindItemByText("Import Passwords"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords"), ControlItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByValue("RecycleBin").Enabled = True
+                ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Delete Password List").Enabled = True
+                ListAdminActionsComboBox.FindItemByText("Save Password List as Template").Enabled = True
+                ListAdminActionsComboBox.FindItemByText("Import Passwords").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords").Enabled = False
                 GridActionsComboBox.Enabled = False
                 GridActionsComboBox2.Enabled = False
                 GridActionsComboBox3.Enabled = False
@@ -93,13 +92,13 @@ Partial Public Class passwords_Shared_viewpasswords
                 AddButton2.Enabled = False
                 AddButton2.OnClientClick = Nothing
                 AddButton2.CssClass = "stLink_Disabled"
-                CType(ListAdminActionsComboBox2.FindItemByValue("RecycleBin"), ControlItem).Enabled = True
-                CType(ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox2.FindItemByText("Delete Password List"), ControlItem).Enabled = True
-                CType(ListAdminActionsComboBox2.FindItemByText("Save Password List as Template"), ControlItem).Enabled = True
-                CType(ListAdminActionsComboBox2.FindItemByText("Import Passwords"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords"), ControlItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByValue("RecycleBin").Enabled = True
+                ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Delete Password List").Enabled = True
+                ListAdminActionsComboBox2.FindItemByText("Save Password List as Template").Enabled = True
+                ListAdminActionsComboBox2.FindItemByText("Import Passwords").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords").Enabled = False
 
             End If
 
@@ -110,14 +109,14 @@ Partial Public Class passwords_Shared_viewpasswords
                 AddButton.Enabled = False
                 AddButton.OnClientClick = Nothing
                 AddButton.CssClass = "stLink_Disabled"
-                CType(ListAdminActionsComboBox.FindItemByValue("RecycleBin"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox.FindItemByText("Bulk Update Password Reset Options"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox.FindItemByText("Delete Password List"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox.FindItemByText("Save Password List as Template"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox.FindItemByText("Import Passwords"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords"), ControlItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByValue("RecycleBin").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Bulk Update Password Reset Options").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Delete Password List").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Save Password List as Template").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Import Passwords").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords").Enabled = False
                 GridActionsComboBox.Enabled = False
                 GridActionsComboBox2.Enabled = False
                 GridActionsComboBox3.Enabled = False
@@ -125,14 +124,14 @@ Partial Public Class passwords_Shared_viewpasswords
                 AddButton2.Enabled = False
                 AddButton2.OnClientClick = Nothing
                 AddButton2.CssClass = "stLink_Disabled"
-                CType(ListAdminActionsComboBox2.FindItemByValue("RecycleBin"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox2.FindItemByText("Bulk Update Password Reset Options"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox2.FindItemByText("Delete Password List"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox2.FindItemByText("Save Password List as Template"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox2.FindItemByText("Import Passwords"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes"), ControlItem).Enabled = False
-                CType(ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords"), ControlItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByValue("RecycleBin").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Bulk Update Password Reset Options").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Delete Password List").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Save Password List as Template").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Import Passwords").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords").Enabled = False
 
             End If
 
@@ -164,10 +163,10 @@ Partial Public Class passwords_Shared_viewpasswords
             ' the other toolbar.
             If FeaturePermission.QueryFeaturesAccess("API Permissions", Session("UserID")) = False Then
 
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs"), ControlItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs").Enabled = False
                 ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs").ToolTip = "This feature has been disabled for your account by the Passwordstate Security Administrators"
 
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs"), ControlItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs").Enabled = False
                 ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs").ToolTip = "This feature has been disabled for your account by the Passwordstate Security Administrators"
 
             End If
@@ -179,10 +178,10 @@ Partial Public Class passwords_Shared_viewpasswords
             ' An AllowExport value of "False" gates Bulk Update Passwords, not an export item.
             If Session("AllowExport") = "False" Then
 
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords"), ControlItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords").Enabled = False
                 ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords").ToolTip = "Exporting Passwords has been disabled for this Password List"
 
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords"), ControlItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords").Enabled = False
                 ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords").ToolTip = "Exporting Passwords has been disabled for this Password List"
 
             End If
@@ -238,10 +237,10 @@ Partial Public Class passwords_Shared_viewpasswords
 
                 If Session("NavigatedFromAdministration") <> "True" Then
 
-                    DirectCast(ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs"), ControlItem).Enabled = False
+                    ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs").Enabled = False
                     ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Web API IDs").ToolTip = "This feature has been disabled for your account by the Passwordstate Security Administrators"
 
-                    DirectCast(ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs"), ControlItem).Enabled = False
+                    ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs").Enabled = False
                     ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Web API IDs").ToolTip = "This feature has been disabled for your account by the Passwordstate Security Administrators"
 
                     APIInformation.Visible = False
@@ -257,24 +256,24 @@ Partial Public Class passwords_Shared_viewpasswords
             ' Passwords, and other lists block Bulk Update Password Reset Options.
             If Session("PasswordListEnabledForReset") = True Then
 
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Import Passwords"), ControlItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Import Passwords").Enabled = False
                 ListAdminActionsComboBox.FindItemByText("Import Passwords").ToolTip = "You cannot use this feature when the Password List is enabled for Password Resets"
 
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Import Passwords"), ControlItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Import Passwords").Enabled = False
                 ListAdminActionsComboBox2.FindItemByText("Import Passwords").ToolTip = "You cannot use this feature when the Password List is enabled for Password Resets"
 
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords"), ControlItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords").Enabled = False
                 ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords").ToolTip = "You cannot use this feature when the Password List is enabled for Password Resets"
 
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords"), ControlItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords").Enabled = False
                 ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords").ToolTip = "You cannot use this feature when the Password List is enabled for Password Resets"
 
             Else
 
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Bulk Update Password Reset Options"), ControlItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Bulk Update Password Reset Options").Enabled = False
                 ListAdminActionsComboBox.FindItemByText("Bulk Update Password Reset Options").ToolTip = "This feature is only used when the Password List is enabled for Password Resets"
 
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Bulk Update Password Reset Options"), ControlItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Bulk Update Password Reset Options").Enabled = False
                 ListAdminActionsComboBox2.FindItemByText("Bulk Update Password Reset Options").ToolTip = "This feature is only used when the Password List is enabled for Password Resets"
 
             End If
@@ -283,10 +282,10 @@ Partial Public Class passwords_Shared_viewpasswords
             ' This only applies to private lists whose owner may not create shared lists.
             If Session("PrivatePasswordList") = "True" AndAlso Session("CreateSharedPasswordLists") = "False" Then
 
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Convert to Shared Password List"), ControlItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Convert to Shared Password List").Enabled = False
                 ListAdminActionsComboBox.FindItemByText("Convert to Shared Password List").ToolTip = "You do not have the correct permissions to create Shared Password Lists"
 
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Convert to Shared Password List"), ControlItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Convert to Shared Password List").Enabled = False
                 ListAdminActionsComboBox2.FindItemByText("Convert to Shared Password List").ToolTip = "You do not have the correct permissions to create Shared Password Lists"
 
             End If
@@ -298,10 +297,10 @@ Partial Public Class passwords_Shared_viewpasswords
                     ' This runs after the administration and impersonation blocks, so an "M"
                     ' holder with PLModifyDelete gets Delete Password List back even when
                     ' impersonating. Only the passive-node block below can turn it off again.
-                    DirectCast(ListAdminActionsComboBox.FindItemByText("Delete Password List"), ControlItem).Enabled = True
+                    ListAdminActionsComboBox.FindItemByText("Delete Password List").Enabled = True
                     ListAdminActionsComboBox.FindItemByText("Delete Password List").ToolTip = ""
 
-                    DirectCast(ListAdminActionsComboBox2.FindItemByText("Delete Password List"), ControlItem).Enabled = True
+                    ListAdminActionsComboBox2.FindItemByText("Delete Password List").Enabled = True
                     ListAdminActionsComboBox2.FindItemByText("Delete Password List").ToolTip = ""
 
                 End If
@@ -325,28 +324,28 @@ Partial Public Class passwords_Shared_viewpasswords
                 GridActionsComboBox2.Enabled = False
                 GridActionsComboBox3.Enabled = False
 
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Delete Password List"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Convert to Shared Password List"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Save Password List as Template"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Import Passwords"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Bulk Update Password Reset Options"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Bulk Permissions for Individual Passwords"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes"), ControlItem).Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Delete Password List").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Convert to Shared Password List").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Save Password List as Template").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Import Passwords").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Bulk Delete Selected Passwords").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Bulk Update Passwords").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Bulk Update Password Reset Options").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Bulk Permissions for Individual Passwords").Enabled = False
+                ListAdminActionsComboBox.FindItemByText("Toggle Visibility of Delete Checkboxes").Enabled = False
 
 
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Delete Password List"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Save Password List as Template"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Convert to Shared Password List"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Import Passwords"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Bulk Update Password Reset Options"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Bulk Permissions for Individual Passwords"), ControlItem).Enabled = False
-                DirectCast(ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes"), ControlItem).Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Delete Password List").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Save Password List as Template").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Convert to Shared Password List").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Import Passwords").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Bulk Delete Selected Passwords").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Bulk Update Passwords").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Bulk Update Password Reset Options").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Bulk Permissions for Individual Passwords").Enabled = False
+                ListAdminActionsComboBox2.FindItemByText("Toggle Visibility of Delete Checkboxes").Enabled = False
 
                 FavoritePasswordList.Enabled = False
                 FavoritePasswordList.ToolTip = "Cannot be used when using the HA Instance of Passwordstate"
