@@ -113,7 +113,7 @@ Partial Class passwords_Shared_viewpasswords
                             Script = Replace(Script, "[ChilkatLicenseKey]", "CHILKAT_LICENSE_KEY_PLACEHOLDER")
                             Script = Replace(Script, "[OpenTimeout]", Common.EscapeSingleQuotes(HttpContext.Current.Session("OpenTimeout")))
                             Script = Replace(Script, "[OperationTimeout]", Common.EscapeSingleQuotes(HttpContext.Current.Session("OperationTimeout")))
-                            Script = Replace(Script, "[FQDN]", Common.EscapeSingleQuotes(sdr("FQDN".ToString())))
+                            Script = Replace(Script, "[FQDN]", Common.EscapeSingleQuotes(sdr("FQDN").ToString()))
 
                             HeartbeatReturnMessage = Common.RunPowerShellScript(Script)
 

@@ -26,7 +26,6 @@ Partial Class passwords_Shared_viewpasswords
         ' grid markup or an earlier call, even when the list flag is True. For example, with
         ' UserName_Visible checked and UserName_Visible False in the row, UserName is hidden. With
         ' UserName_Visible unchecked, it stays as it was.
-        Dim sSQL As String = ""
         Dim DR As DataRow
         Dim dt As New DataTable
 

@@ -246,9 +246,7 @@ Partial Public Class passwords_Shared_viewpasswords
                         ' sharing that LinkID is moved, across all lists, including the selected
                         ' record itself. Each record uses its own list name and ID from the join.
                         If Session("SyncLinkedPasswordDeleteStatus") = True And Not item.GetDataKeyValue("LinkID").ToString = "" Then
-                            Dim PwID As String = ""
                             Dim sqlSelect As String = ""
-                            Dim PasswordListID As Integer = 0
 
                             ' OleDb needs a Provider keyword, so it is prepended to the configured
                             ' connection string.
@@ -266,15 +264,15 @@ Partial Public Class passwords_Shared_viewpasswords
                             ' SQL.
                             myCommand.Parameters.AddWithValue("LinkID", item.GetDataKeyValue("LinkID"))
 
-                            Dim dr5 As OleDbDataReader = myCommand.ExecuteReader
+                            Dim linkedReader As OleDbDataReader = myCommand.ExecuteReader
                             ' If no record matches the LinkID, nothing is moved for this row.
-                            If dr5.HasRows() Then
-                                Do While dr5.Read()
-                                    Passwordstate.Password.MovePasswordRecycleBin(dr5("PasswordID"), dr5("Title").ToString, dr5("PasswordList").ToString, dr5("PasswordListID").ToString, dr5("UserName").ToString, dr5("Description").ToString)
+                            If linkedReader.HasRows() Then
+                                Do While linkedReader.Read()
+                                    Passwordstate.Password.MovePasswordRecycleBin(linkedReader("PasswordID"), linkedReader("Title").ToString, linkedReader("PasswordList").ToString, linkedReader("PasswordListID").ToString, linkedReader("UserName").ToString, linkedReader("Description").ToString)
                                 Loop
                             End If
 
-                            dr5.Dispose()
+                            linkedReader.Dispose()
                             myCommand.Dispose()
                             myConnection.Dispose()
                         Else
@@ -289,10 +287,9 @@ Partial Public Class passwords_Shared_viewpasswords
                     QueryDeletedPasswordsCount()
                     RadGrid1.Rebind()
 
-                    Dim strToolTip As String = "displayPopupMessage(""Password Records Successfully Deleted."");"
                     ' Startup scripts are keyed by type and name, so only one registration with
                     ' this key takes effect per request.
-                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "javascriptFunction", strToolTip.ToString(), True)
+                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "javascriptFunction", "displayPopupMessage(""Password Records Successfully Deleted."");", True)
                 End If
             Case "WebAPI"
                 ' Showing API IDs hides the header and description and shows the list ID. Hiding
@@ -365,9 +362,7 @@ Partial Public Class passwords_Shared_viewpasswords
                     For Each item As GridDataItem In RadGrid1.SelectedItems
 
                         If Session("SyncLinkedPasswordDeleteStatus") = True And Not item.GetDataKeyValue("LinkID").ToString = "" Then
-                            Dim PwID As String = ""
                             Dim sqlSelect As String = ""
-                            Dim PasswordListID As Integer = 0
 
                             Dim myConnection As OleDbConnection = New OleDbConnection("Provider=SQLNCLI11;" & System.Configuration.ConfigurationManager.ConnectionStrings("PasswordstateConnectionString").ConnectionString)
                             Dim myCommand As OleDbCommand = New OleDbCommand(sqlSelect, myConnection)
@@ -381,14 +376,14 @@ Partial Public Class passwords_Shared_viewpasswords
                             myCommand = New OleDbCommand(sqlSelect, myConnection)
                             myCommand.Parameters.AddWithValue("LinkID", item.GetDataKeyValue("LinkID"))
 
-                            Dim dr5 As OleDbDataReader = myCommand.ExecuteReader
-                            If dr5.HasRows() Then
-                                Do While dr5.Read()
-                                    Passwordstate.Password.MovePasswordRecycleBin(dr5("PasswordID"), dr5("Title").ToString, dr5("PasswordList").ToString, dr5("PasswordListID").ToString, dr5("UserName").ToString, dr5("Description").ToString)
+                            Dim linkedReader As OleDbDataReader = myCommand.ExecuteReader
+                            If linkedReader.HasRows() Then
+                                Do While linkedReader.Read()
+                                    Passwordstate.Password.MovePasswordRecycleBin(linkedReader("PasswordID"), linkedReader("Title").ToString, linkedReader("PasswordList").ToString, linkedReader("PasswordListID").ToString, linkedReader("UserName").ToString, linkedReader("Description").ToString)
                                 Loop
                             End If
 
-                            dr5.Dispose()
+                            linkedReader.Dispose()
                             myCommand.Dispose()
                             myConnection.Dispose()
                         Else
@@ -399,8 +394,7 @@ Partial Public Class passwords_Shared_viewpasswords
                     QueryDeletedPasswordsCount()
                     RadGrid1.Rebind()
 
-                    Dim strToolTip As String = "displayPopupMessage(""Password Records Successfully Deleted."");"
-                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "javascriptFunction", strToolTip.ToString(), True)
+                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "javascriptFunction", "displayPopupMessage(""Password Records Successfully Deleted."");", True)
                 End If
             Case "WebAPI"
                 If Session("ShowWebAPIIDs") = True Then

@@ -135,10 +135,10 @@ Partial Class passwords_Shared_viewpasswords
                     ReDim Preserve hideColumns(x)
                 End If
 
-                Dim ds As DataTable = Password.QueryPasswords(Session("PasswordListID"), "")
+                Dim dtPasswords As DataTable = Password.QueryPasswords(Session("PasswordListID"), "")
 
                 'Write out an auditing record - informing that this Admin exported this records information
-                If ds.Rows.Count = 0 Then
+                If dtPasswords.Rows.Count = 0 Then
 
                     'Do Nothing
                 Else
@@ -146,23 +146,23 @@ Partial Class passwords_Shared_viewpasswords
                     ' One "Password Viewed" record is written for each row whose AllowExport is
                     ' "True". This happens before the history is queried. Rows without that flag get
                     ' no per-password record.
-                    For Each row As DataRow In ds.Rows()
+                    For Each row As DataRow In dtPasswords.Rows()
 
                         If row("AllowExport").ToString = "True" Then
 
                             ' Write out an auditing record - informing that this Admin exported this records information
                             Dim auditing As String = HttpContext.Current.Session("FirstName") & " " & HttpContext.Current.Session("Surname") & " (" & HttpContext.Current.Session("UserID") & ") run the 'All Password History Report', resulting in the viewing of the password for '" & row("Title").ToString & "' (" & Session("PasswordList") & "). "
-                            Dim temp As String = "(Title = " & row("Title").ToString
+                            Dim rowDetail As String = "(Title = " & row("Title").ToString
 
                             If row("UserName").ToString <> "" Then
-                                temp += ", UserName = " & row("UserName").ToString
+                                rowDetail += ", UserName = " & row("UserName").ToString
                             End If
 
                             If row("Description").ToString <> "" Then
-                                temp += ", Description = " & row("Description").ToString
+                                rowDetail += ", Description = " & row("Description").ToString
                             End If
 
-                            auditing += temp & ")."
+                            auditing += rowDetail & ")."
 
                             Audit.AddAuditing("Password Viewed", auditing, Session("PasswordListID"), row("PasswordID"))
 
@@ -423,9 +423,7 @@ Partial Class passwords_Shared_viewpasswords
 
                 FilterAuditingByUser(splitArguments(1))
 
-                Dim javaScript As String = "$('#ClearFilterButton').show();"
-
-                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavascript", javaScript.ToString, True)
+                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavascript", "$('#ClearFilterButton').show();", True)
 
             End If
 
@@ -489,7 +487,7 @@ Partial Class passwords_Shared_viewpasswords
 
             javaScript = "displayCharts();"
 
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "JavaScript", javaScript.ToString, True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "JavaScript", javaScript, True)
 
         End If
 

@@ -25,7 +25,7 @@ Partial Public Class passwords_Shared_viewpasswords
 
             SecureURL = "/passwords/shared/editpassword.aspx"
             scriptString = "OpenAddEditPasswordWindow('" + SecureURL + "');"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString.ToString, True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString, True)
         End If
 
         If e.CommandName = "ViewDocuments" Then
@@ -51,7 +51,7 @@ Partial Public Class passwords_Shared_viewpasswords
             Session("LinkID") = strSplitArray(4)
 
             Dim scriptString As String = "top.openMyRadWindow('/passwords/shared/viewlinkedpasswords.aspx', 850, 420);"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString.ToString, True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString, True)
         End If
 
         If e.CommandName = "ViewPermissions" Then
@@ -63,7 +63,7 @@ Partial Public Class passwords_Shared_viewpasswords
             Session("PasswordList") = strSplitArray(3)
 
             Dim scriptString As String = "top.openMyRadWindow('/passwords/shared/viewindividualpermissions.aspx', 850, 420);"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString.ToString, True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString, True)
         End If
 
         If e.CommandName = "FilterAuditing" Then
@@ -90,7 +90,7 @@ Partial Public Class passwords_Shared_viewpasswords
             Session("PasswordListID") = strSplitArray(1)
 
             Dim scriptString As String = "top.openPasswordWindow('/passwords/shared/editpassword.aspx?Permission=RecentActivity', 730, 590);"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString.ToString, True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString, True)
         End If
 
         If e.CommandName = "ViewHistoryFromAuditing" Then
@@ -100,7 +100,7 @@ Partial Public Class passwords_Shared_viewpasswords
             Session("PasswordListID") = strSplitArray(1)
 
             Dim scriptString As String = "top.openPasswordWindow('/passwords/shared/viewhistory.aspx?NavFrom=PasswordsPage', 730, 590);"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString.ToString, True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString, True)
         End If
 
         If e.CommandName = "ViewFailedResetHistory" Then
@@ -110,12 +110,12 @@ Partial Public Class passwords_Shared_viewpasswords
             Session("PasswordListID") = strSplitArray(1)
 
             Dim scriptString As String = "top.openPasswordWindow('/passwords/shared/viewfailedresethistory.aspx?NavFrom=PasswordsPage', 730, 590);"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString.ToString, True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", scriptString, True)
         End If
     End Sub
 
     Protected Sub AddAuditEvent(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim strValue As String = hiddenPasswordField.Value.ToString()
+        Dim strValue As String = hiddenPasswordField.Value
         Dim strSplitArray As String() = strValue.Split(New Char() {ChrW(191)})
 
         Dim strPasswordType As String = strSplitArray(0)
@@ -133,8 +133,6 @@ Partial Public Class passwords_Shared_viewpasswords
         Try
             If strPasswordType = "Password" Or strPasswordType = "GenericField1Password" Or strPasswordType = "GenericField2Password" Or strPasswordType = "GenericField3Password" Or strPasswordType = "GenericField4Password" Or strPasswordType = "GenericField5Password" Or strPasswordType = "GenericField6Password" Or strPasswordType = "GenericField7Password" Or strPasswordType = "GenericField8Password" Or strPasswordType = "GenericField9Password" Or strPasswordType = "GenericField10Password" Then
                 auditSubject = "Password Copied to Clipboard"
-
-                Dim strObjectID As String = Me.ObjectID.Text
 
                 Select Case strPasswordType
                     Case "GenericField1Password"
@@ -170,7 +168,7 @@ Partial Public Class passwords_Shared_viewpasswords
                     Passwordstate.Email.NotifySubscribers("Password Copied To Clipboard", Session("PasswordListID"), Session("PasswordList"), strPasswordID, strTitle, "")
 
                     If HttpContext.Current.Session("PassiveNode") = False Then ' If we are in Active Node mode, check if we have to begin timer for a one-time access password 
-                        Dim _badResetPasswordID As Boolean = Passwordstate.Password.CheckIfOneTimeAccess(strPasswordID, strTitle, Session("PasswordListID"), Session("PasswordList")) 'Check if we must start one time access password timer, if it is set
+                        Dim IsOneTimePassword As Boolean = Passwordstate.Password.CheckIfOneTimeAccess(strPasswordID, strTitle, Session("PasswordListID"), Session("PasswordList")) 'Check if we must start one time access password timer, if it is set
                     End If
                 End If
 
@@ -190,7 +188,7 @@ Partial Public Class passwords_Shared_viewpasswords
             End If
 
             scriptToExecute = "top.initiateClipboardClear();"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ClearClipboard", scriptToExecute.ToString, True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ClearClipboard", scriptToExecute, True)
 
             ' Rebind Grid2, incase we just copied something to the clipboard
             If Session("RecentActivity_Visible") = True Then
@@ -266,9 +264,7 @@ Partial Public Class passwords_Shared_viewpasswords
     End Sub
 
     Protected Function GetPasswordStrengthImage(ByVal PasswordStrength As String) As String
-        Dim maxScore As Integer = 0
         Dim strengthStr As String = ""
-        Dim returnStr As String = ""
 
 
         Select Case PasswordStrength
@@ -288,9 +284,7 @@ Partial Public Class passwords_Shared_viewpasswords
     End Function
 
     Protected Function GetPasswordStrengthText(ByVal PasswordStrength As String) As String
-        Dim maxScore As Integer = 0
         Dim strengthStr As String = ""
-        Dim returnStr As String = ""
 
 
         Select Case PasswordStrength
@@ -391,20 +385,20 @@ Partial Public Class passwords_Shared_viewpasswords
     Protected Sub RadGrid1_NeedDataSource(ByVal source As Object, ByVal e As Telerik.Web.UI.GridNeedDataSourceEventArgs) Handles RadGrid1.NeedDataSource
         Get_RadGrid1_Data()
 
-        Dim grid1Column1 As GridBoundColumn = CType(RadGrid1.Columns.FindByUniqueName("LastUpdated"), GridBoundColumn)
+        Dim lastUpdatedColumn As GridBoundColumn = CType(RadGrid1.Columns.FindByUniqueName("LastUpdated"), GridBoundColumn)
         If Not Session("UserCultureInfo").ToString() = "" Then
             Dim userCulture As New System.Globalization.CultureInfo(Session("UserCultureInfo").ToString(), False)
             Dim dateAndTimeInfo As System.Globalization.DateTimeFormatInfo = userCulture.DateTimeFormat
-            grid1Column1.DataFormatString = "{0:" + dateAndTimeInfo.ShortDatePattern + " " + dateAndTimeInfo.LongTimePattern + "}"
+            lastUpdatedColumn.DataFormatString = "{0:" + dateAndTimeInfo.ShortDatePattern + " " + dateAndTimeInfo.LongTimePattern + "}"
         Else
             Dim defaultCulture As New System.Globalization.CultureInfo(Session("CultureInfo").ToString(), False)
             Dim dateAndTimeInfo2 As System.Globalization.DateTimeFormatInfo = defaultCulture.DateTimeFormat
-            grid1Column1.DataFormatString = "{0:" + dateAndTimeInfo2.ShortDatePattern + " " + dateAndTimeInfo2.LongTimePattern + "}"
+            lastUpdatedColumn.DataFormatString = "{0:" + dateAndTimeInfo2.ShortDatePattern + " " + dateAndTimeInfo2.LongTimePattern + "}"
         End If
 
         Dim hide As String
         hide = "HideLoadingAnimation();"
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "myJavaScript", hide.ToString, True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "myJavaScript", hide, True)
     End Sub
 
 End Class

@@ -19,7 +19,6 @@ Partial Public Class passwords_Shared_viewpasswords
     ''' </summary>
     Sub ApplyPasswordListOptions()
 
-        Dim securitygroupID As String = ""
         Dim Permissions As String = "G" ' Default to Guest permisison
         Dim objds As New DataTable
 

@@ -144,22 +144,22 @@ Partial Public Class passwords_Shared_viewpasswords
         ' This needs at least five colon-separated parts, each "True" or "False", read in the
         ' order A, M, V, G, administrator. Fewer parts throw IndexOutOfRangeException, and other
         ' text throws InvalidCastException.
-        Dim PWArray As String() = Session("ShowRecentActivityGridTo").Split(New Char() {":"c})
+        Dim roleFlags As String() = Session("ShowRecentActivityGridTo").Split(New Char() {":"c})
 
         ' The checks are ORed, so any single matching role flag allows the panel.
-        If CType(PWArray(0), Boolean) And Session("PasswordListPermissions") = "A" Then
+        If CType(roleFlags(0), Boolean) And Session("PasswordListPermissions") = "A" Then
             showRecentActivity = True
         End If
-        If CType(PWArray(1), Boolean) And Session("PasswordListPermissions") = "M" Then
+        If CType(roleFlags(1), Boolean) And Session("PasswordListPermissions") = "M" Then
             showRecentActivity = True
         End If
-        If CType(PWArray(2), Boolean) And Session("PasswordListPermissions") = "V" Then
+        If CType(roleFlags(2), Boolean) And Session("PasswordListPermissions") = "V" Then
             showRecentActivity = True
         End If
-        If CType(PWArray(3), Boolean) And Session("PasswordListPermissions") = "G" Then
+        If CType(roleFlags(3), Boolean) And Session("PasswordListPermissions") = "G" Then
             showRecentActivity = True
         End If
-        If CType(PWArray(4), Boolean) And Session("UserIsAdministrator") = True Then
+        If CType(roleFlags(4), Boolean) And Session("UserIsAdministrator") = True Then
             showRecentActivity = True
         End If
 
@@ -212,15 +212,15 @@ Partial Public Class passwords_Shared_viewpasswords
         Dim Value As String = ""
         Dim IsOneTimePassword As Boolean = False
 
-        Dim PasswordList As New DataTable
+        Dim dtPassword As New DataTable
 
-        PasswordList = Passwordstate.Password.QueryPassword(New String() {Session("PasswordListID"), PasswordID.Text})
+        dtPassword = Passwordstate.Password.QueryPassword(New String() {Session("PasswordListID"), PasswordID.Text})
 
         ' An empty query result leaves Value empty and IsOneTimePassword False, and the client
         ' script still runs.
-        If PasswordList.Rows.Count <> 0 Then
+        If dtPassword.Rows.Count <> 0 Then
 
-            For Each r As DataRow In PasswordList.Rows
+            For Each r As DataRow In dtPassword.Rows
 
                 Dim s As String = ObjectID.Text
 
@@ -264,15 +264,15 @@ Partial Public Class passwords_Shared_viewpasswords
         ' The value is HTML-encoded before it is placed in the text box, so markup characters in a
         ' stored field are not rendered as HTML.
         TheValue.Text = HttpUtility.HtmlEncode(Value)
-        PasswordList.Clear()
-        PasswordList.Dispose()
-        PasswordList = Nothing
+        dtPassword.Clear()
+        dtPassword.Dispose()
+        dtPassword = Nothing
 
         ' The Boolean concatenates as "True" or "False", and that text is what the script function
         ' receives.
         Script = "showHidePassword('" & IsOneTimePassword & "');"
 
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "myJavaScript", Script.ToString(), True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "myJavaScript", Script, True)
     End Sub
 
     Protected Sub ClearFilterButton2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ClearFilterButton2.Click
@@ -287,10 +287,7 @@ Partial Public Class passwords_Shared_viewpasswords
         ' checkbox.
         Passwordstate.PasswordList.ToggleFavoriteStatus(Session("PasswordListID"), FavoritePasswordList.Checked)
 
-        Dim Script As String
-
-        Script = "favoritePasswordListClicked();"
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "myJavaScript", Script.ToString(), True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "myJavaScript", "favoritePasswordListClicked();", True)
     End Sub
 
     Protected Sub RefreshAuditingButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RefreshAuditingButton.Click

@@ -8,10 +8,10 @@ Partial Public Class passwords_Shared_viewpasswords
     Protected Sub ExportButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExportButton.Click
         ' Only a permission code of "A" lets the export run. Any other value skips straight to the
         ' session cleanup and Response.End, so the response is empty.
-        Dim hasDashboardOnlyPermission As String = Passwordstate.PasswordList.QueryPasswordListPermission(Session("PasswordListID"))
+        Dim permissionLevel As String = Passwordstate.PasswordList.QueryPasswordListPermission(Session("PasswordListID"))
 
         Try
-            If hasDashboardOnlyPermission = "A" Then
+            If permissionLevel = "A" Then
                 ' The flag stays True for the whole export and is reset below on every path, including
                 ' a denied one.
                 Session("ReportRunning") = True
@@ -216,12 +216,12 @@ Partial Public Class passwords_Shared_viewpasswords
                         End If
                     Next
 
-                    Dim tempPath As String = Request.PhysicalApplicationPath
+                    Dim serverPath As String = Request.PhysicalApplicationPath
                     Dim csv As String = Passwordstate.Password.CreateCSVStringForPasswordExport(dt, GenericField1_Label.Text, GenericField2_Label.Text, GenericField3_Label.Text, GenericField4_Label.Text, GenericField5_Label.Text, GenericField6_Label.Text, GenericField7_Label.Text, GenericField8_Label.Text, GenericField9_Label.Text, GenericField10_Label.Text, True, ExcludeColumns)
                     Dim tempFileName As String = Session("UserID").Replace("\", "-")
 
-                    If File.Exists(tempPath & "upload\results-" & tempFileName & ".csv") = True Then
-                        File.Delete(tempPath & "upload\results-" & tempFileName & ".csv")
+                    If File.Exists(serverPath & "upload\results-" & tempFileName & ".csv") = True Then
+                        File.Delete(serverPath & "upload\results-" & tempFileName & ".csv")
                     End If
 
                     ' Clears any page output already buffered so the response holds only the zip
@@ -233,17 +233,17 @@ Partial Public Class passwords_Shared_viewpasswords
                     Dim zipName As String = String.Format("results-{0}.zip", DateTime.Now.ToString("yyyy-MMM-dd-HHmmss"))
                     Response.ContentType = "application/zip"
                     Response.AddHeader("content-disposition", "inline; filename=""" & zipName & """")
-                    Using test = New ZipFile()
+                    Using zip = New ZipFile()
                         ' The archive password comes from the session. It is removed after the export,
                         ' so it must be set again before every export.
-                        test.Password = Session("ZipProtection")
+                        zip.Password = Session("ZipProtection")
                         ' WinZipAes256 in FIPS mode too: the zip library's AES is a FIPS-validated one.
-                        test.Encryption = EncryptionAlgorithm.WinZipAes256
+                        zip.Encryption = EncryptionAlgorithm.WinZipAes256
                         ' The CSV is encoded as UTF-8 without a byte-order mark.
-                        test.AddEntry("results-" & tempFileName & ".csv", csv, New System.Text.UTF8Encoding(False))
+                        zip.AddEntry("results-" & tempFileName & ".csv", csv, New System.Text.UTF8Encoding(False))
                         ' The archive is written straight to the response stream, so no zip file is
                         ' created on disk.
-                        test.Save(Response.OutputStream)
+                        zip.Save(Response.OutputStream)
                     End Using
                 End If
 

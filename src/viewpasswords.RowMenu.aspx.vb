@@ -49,7 +49,7 @@ Partial Class passwords_Shared_viewpasswords
             Session.Remove("RSL_AccountType")
 
             Dim jsString As String = "openConnection('" & LaunchURL & "');"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", jsString.ToString, True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", jsString, True)
 
         Next
 
@@ -77,20 +77,20 @@ Partial Class passwords_Shared_viewpasswords
                 RadGrid1.Rebind()
                 RadGrid2.Rebind()
                 Dim js As String = "displayPopupMessage('Password Checked Back In.');"
-                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavaScript", js.ToString, True)
+                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavaScript", js, True)
 
             Case "Copy or Move to Different Password List"
 
                 Session("PasswordID") = Values(0)
                 Dim jsString As String = "top.openMyRadWindow('/passwords/shared/copymove.aspx', 580, 650);"
-                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", jsString.ToString, True)
+                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", jsString, True)
 
             Case "Copy or Email Password Permalink"
 
                 Session("PasswordID") = Values(0)
                 Session("PasswordListID") = Values(3)
                 Dim jsString As String = "top.openMyRadWindow('/passwords/shared/emailpasswordlink.aspx', 715, 500);"
-                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", jsString.ToString, True)
+                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", jsString, True)
 
             Case "Remote Session Launcher with these Credentials"
 
@@ -161,7 +161,7 @@ Partial Class passwords_Shared_viewpasswords
                     Session("RSL_AccountType") = Values(14)
 
                     Dim jsString As String = "window.open('/hosts/launchfrompasswordstab.aspx');"
-                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", jsString.ToString, True)
+                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", jsString, True)
 
                 Else
 
@@ -189,7 +189,7 @@ Partial Class passwords_Shared_viewpasswords
                 Else
                     js = "displayPopupMessage('Failure - Please check auditing data for reason.');"
                 End If
-                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavaScript", js.ToString, True)
+                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavaScript", js, True)
 
             Case "View Individual Password Permissions"
 
@@ -203,7 +203,7 @@ Partial Class passwords_Shared_viewpasswords
                 Session("PasswordListID") = Values(3)
                 Session("PasswordID") = Values(0)
                 Dim jsString As String = "top.openMyRadWindow('/passwords/shared/viewhistory.aspx?NavFrom=PasswordsPage', 820, 550);"
-                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", jsString.ToString, True)
+                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", jsString, True)
 
             Case "View Linked Passwords"
 
@@ -212,7 +212,7 @@ Partial Class passwords_Shared_viewpasswords
                 Session("PasswordID") = Values(0)
                 Session("LinkID") = Values(5)
                 Dim jsString As String = "top.openMyRadWindow('/passwords/shared/viewlinkedpasswords.aspx', 850, 420);"
-                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", jsString.ToString, True)
+                ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", jsString, True)
 
             Case "View Documents"
 
@@ -230,13 +230,11 @@ Partial Class passwords_Shared_viewpasswords
 
             Case "Delete"
 
-                If (Session("SyncLinkedPasswordDeleteStatus") = True) And (Values(5).ToString <> "") Then
+                If (Session("SyncLinkedPasswordDeleteStatus") = True) And (Values(5) <> "") Then
                     Dim sqlConnection2 As OleDb.OleDbConnection
                     Dim sqlCmd2 As OleDb.OleDbCommand
-                    Dim salaryReader As OleDb.OleDbDataReader
+                    Dim linkedPasswordsReader As OleDb.OleDbDataReader
                     Dim cmd2 As String = ""
-                    Dim temp As String = ""
-                    Dim x As Integer = 0
 
                     sqlConnection2 = New OleDb.OleDbConnection("Provider=SQLNCLI11;" & Configuration.ConfigurationManager.ConnectionStrings("PasswordstateConnectionString").ConnectionString)
                     sqlCmd2 = New OleDb.OleDbCommand(cmd2, sqlConnection2)
@@ -247,16 +245,16 @@ Partial Class passwords_Shared_viewpasswords
                     cmd2 &= "INNER JOIN [PasswordLists] ON PasswordLists.PasswordListID = Passwords.PasswordListID "
                     cmd2 &= "WHERE (Passwords.LinkID = ?)"
                     sqlCmd2 = New OleDb.OleDbCommand(cmd2, sqlConnection2)
-                    sqlCmd2.Parameters.AddWithValue("LinkID", Values(5).ToString)
-                    salaryReader = sqlCmd2.ExecuteReader()
+                    sqlCmd2.Parameters.AddWithValue("LinkID", Values(5))
+                    linkedPasswordsReader = sqlCmd2.ExecuteReader()
 
-                    If salaryReader.HasRows Then
-                        While salaryReader.Read
-                            Password.MovePasswordRecycleBin(salaryReader("PasswordID"), salaryReader("Title").ToString, salaryReader("PasswordList").ToString, salaryReader("PasswordListID").ToString, salaryReader("UserName").ToString, salaryReader("Description").ToString)
+                    If linkedPasswordsReader.HasRows Then
+                        While linkedPasswordsReader.Read
+                            Password.MovePasswordRecycleBin(linkedPasswordsReader("PasswordID"), linkedPasswordsReader("Title").ToString, linkedPasswordsReader("PasswordList").ToString, linkedPasswordsReader("PasswordListID").ToString, linkedPasswordsReader("UserName").ToString, linkedPasswordsReader("Description").ToString)
                         End While
                     End If
 
-                    salaryReader.Dispose()
+                    linkedPasswordsReader.Dispose()
                     sqlCmd2.Dispose()
                     sqlConnection2.Dispose()
                 Else

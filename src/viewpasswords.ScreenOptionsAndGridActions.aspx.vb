@@ -44,7 +44,7 @@ Partial Class passwords_Shared_viewpasswords
             Dim an_Script As String = "displayCharts();"
             ' Each key is registered at most once per page, so the "JavaScript" key stops this
             ' call from being added twice in one response.
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "JavaScript", an_Script.ToString, True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "JavaScript", an_Script, True)
         End If
     End Sub
 
@@ -77,7 +77,7 @@ Partial Class passwords_Shared_viewpasswords
             Case "Excellent"
                 strength = "4"
         End Select
-        DirectCast(ExpressionItem, RadFilterSingleValueExpression(Of String)).Value = strength
+        ExpressionItem.Value = strength
         queryProvider = New RadFilterSqlQueryProvider()
         queryProvider.ProcessGroup(RadFilter1.RootGroup)
         RadGrid1.MasterTableView.FilterExpression = queryProvider.Result
@@ -95,13 +95,12 @@ Partial Class passwords_Shared_viewpasswords
     ''' <remarks></remarks>
     Sub QueryPasswordStrengthPolicy(ByVal PasswordStrengthPolicyID As Integer)
 
-        Dim str_PasswordStrengthPolicyDurations As String = ""
         Dim dt_PasswordStrengthPolicies As New DataTable
         dt_PasswordStrengthPolicies = PasswordStrengthPolicy.QueryPasswordStrengthPolicy(PasswordStrengthPolicyID)
 
         Dim row As DataRow
         If dt_PasswordStrengthPolicies.Rows.Count = 0 Then
-            HttpContext.Current.Session("FunctionCall") = "Page = " & Me.Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodInfo.GetCurrentMethod.Name.ToString
+            HttpContext.Current.Session("FunctionCall") = "Page = " & Me.Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodInfo.GetCurrentMethod.Name
             ' Passing False means the response is not ended, so the code after this still runs and
             ' the table is still disposed.
             Response.Redirect("/error/recordnotfound.aspx", False)
@@ -144,7 +143,7 @@ Partial Class passwords_Shared_viewpasswords
         Dim an_Script As String
         Dim QueryString As String = "/passwords/shared/addpassword.aspx?AllowExport=" & ButtonState
         an_Script = "OpenAddEditPasswordWindow('" & QueryString & "');"
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", an_Script.ToString, True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", an_Script, True)
 
     End Sub
 
@@ -163,7 +162,7 @@ Partial Class passwords_Shared_viewpasswords
         Dim an_Script As String
         Dim QueryString As String = "/passwords/shared/addpassword.aspx?AllowExport=" & ButtonState
         an_Script = "OpenAddEditPasswordWindow('" & QueryString & "');"
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", an_Script.ToString, True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "OpenWindow", an_Script, True)
 
     End Sub
 
@@ -206,7 +205,7 @@ Partial Class passwords_Shared_viewpasswords
         End If
 
         Dim an_Script As String = "displayPopupMessage('Grid Settings Successfully Saved.');"
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", an_Script.ToString, True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", an_Script, True)
 
     End Sub
 
@@ -244,7 +243,7 @@ Partial Class passwords_Shared_viewpasswords
         End If
 
         Dim an_Script As String = "displayPopupMessage('Grid Settings Successfully Saved.');"
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", an_Script.ToString, True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", an_Script, True)
 
     End Sub
 
@@ -284,7 +283,7 @@ Partial Class passwords_Shared_viewpasswords
         End If
 
         Dim an_Script As String = "displayPopupMessage('Grid Settings Successfully Saved.');"
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", an_Script.ToString, True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", an_Script, True)
 
     End Sub
 
